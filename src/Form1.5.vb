@@ -6,8 +6,9 @@ Partial Public Class Form1
 
     Public Const WM_SETREDRAW = &HB
 
-    Public CatalinaFile As String
-    Public BigBasicFile As String
+    Public CatalinaFile As String = "New.c"
+    Public BigBasicFile As String = "New.bas"
+    Public CatalinaCommand As String = "catalina -lc New.c"
 
     Public CompilePause As Boolean
 
@@ -171,7 +172,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         ColorBasic()
     End Sub
 
@@ -464,7 +465,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CompileCCodeWithTinyCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CompileCCodeWithTinyCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompileCCodeWithTinyCToolStripMenuItem.Click
         CompileTinyC()
     End Sub
 
@@ -529,7 +530,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         Dim error_returned As Boolean = False
 
         CompilePause = False
@@ -550,7 +551,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
 
         BigBasicFile = "New.bas"
         RichTextBox4.Clear()
@@ -621,5 +622,150 @@ Partial Public Class Form1
 
     End Function
 
+
+    ''' <summary>
+    ''' Translates the BASIC editor with BCX and patches the C into the Catalina demos folder and
+    ''' the C code tab. Returns True when BCX reported an error (it then wrote no Cat3.c).
+    ''' </summary>
+    Public Function RunBCX() As Boolean
+        Dim Temp As String
+        Dim SaveFlag As Boolean
+        Dim StrUpper As Boolean
+        Dim Add_itoa As Boolean
+        Dim Patched As String = "C:\Program Files\BCX\Bin\Cat4.c"
+        Dim myProcess As New Process()
+        Dim ex As Exception
+
+        CatalinaFile = Strings.Left(BigBasicFile, Len(BigBasicFile) - 4) & ".c"
+
+        'Save the Basic
+        FileOpen(1, "C:\Program Files\BCX\Bin\" & BigBasicFile, OpenMode.Output)
+        For Each Temp In RichTextBox4.Lines
+            PrintLine(1, Temp)
+        Next
+        FileClose(1)
+
+        CatalinaCommand = ExtractCommand(BigBasicFile, "Cat1.bas")
+        Label38.Text = CatalinaCommand
+        BinaryPreprocessor("Cat1.bas", "Cat3.bas")
+
+        'Run Bat file to translate the Basic
+        Try : Kill("C:\Program Files\BCX\Bin\Cat3.c") : Catch ex : End Try
+        FileOpen(1, "C:\Program Files\BCX\Bin\bcx.bat", OpenMode.Output)
+        PrintLine(1, "bc Cat3")
+        If CompilePause = True Then PrintLine(1, "pause")
+        FileClose(1)
+        myProcess.StartInfo.FileName = "bcx.bat"
+        myProcess.StartInfo.WorkingDirectory = "C:\Program Files\BCX\Bin"
+        myProcess.Start()
+        myProcess.WaitForExit()
+
+        'No Cat3.c means BCX found an error
+        Try : StrUpper = FindStrUpperLower() : Catch ex : Return True : End Try
+        Add_itoa = Find_itoa()
+
+        FileOpen(1, "C:\Program Files\BCX\Bin\Cat3.c", OpenMode.Input)
+        FileOpen(2, Patched, OpenMode.Output)
+        Do While Not EOF(1)
+            Temp = LineInput(1)
+            SaveFlag = True
+            SaveFlag = Trim_Replace(Temp, SaveFlag)
+            SaveFlag = MakeLCaseTBL(Temp, SaveFlag)
+            SaveFlag = Instr(Temp, SaveFlag)
+            SaveFlag = Chr_declare(Temp, SaveFlag)
+            SaveFlag = Mid_declare(Temp, SaveFlag)
+            SaveFlag = Lpad_declare(Temp, SaveFlag)
+            SaveFlag = Chr_replace(Temp, SaveFlag)
+            SaveFlag = Left_replace(Temp, SaveFlag)
+            SaveFlag = String_Replace(Temp, SaveFlag)
+            If StrUpper = True Then
+                SaveFlag = Str_upper_declare(Temp, SaveFlag)
+                SaveFlag = Str_upper(Temp, SaveFlag)
+            ElseIf Add_itoa = True Then
+                SaveFlag = Add_itoa_declare(Temp, SaveFlag)
+                SaveFlag = Add_itoa_code(Temp, SaveFlag)
+            End If
+            If SaveFlag = True Then PrintLine(2, Temp)
+        Loop
+        FileClose(1)
+        FileClose(2)
+
+        'strupr took the banners, so itoa goes in with a second pass
+        If StrUpper = True And Add_itoa = True Then
+            FileOpen(1, Patched, OpenMode.Input)
+            Patched = "C:\Program Files\BCX\Bin\Cat5.c"
+            FileOpen(2, Patched, OpenMode.Output)
+            Do While Not EOF(1)
+                Temp = LineInput(1)
+                SaveFlag = Add_itoa_code(Temp, Add_itoa_declare(Temp, True))
+                If SaveFlag = True Then PrintLine(2, Temp)
+            Loop
+            FileClose(1)
+            FileClose(2)
+        End If
+
+        BubbleSortMemset(Patched, "C:\Program Files\BCX\Bin\Cat6.c")
+        RemoveStatic("C:\Program Files\BCX\Bin\Cat6.c", "C:\Program Files\Catalina\Demos\" & CatalinaFile)
+
+        'Show the C
+        Temp = ""
+        FileOpen(1, "C:\Program Files\Catalina\Demos\" & CatalinaFile, OpenMode.Input)
+        Do While Not EOF(1)
+            Temp = Temp & LineInput(1) & vbCrLf
+        Loop
+        FileClose(1)
+        RichTextBox1.Text = Temp
+        Return False
+
+    End Function
+
+    ''' <summary>
+    ''' Saves the C code tab as plain text under CatalinaFile in the Catalina demos folder.
+    ''' </summary>
+    Public Sub SaveCatalina()
+        Dim Temp As String
+
+        FileOpen(1, "C:\Program Files\Catalina\Demos\" & CatalinaFile, OpenMode.Output)
+        For Each Temp In RichTextBox1.Lines
+            PrintLine(1, Temp)
+        Next
+        FileClose(1)
+
+    End Sub
+
+    Public Sub CompileDownloadRunNoXMM()
+        CompileDownload("payload ")
+    End Sub
+
+    Public Sub PayloadCompile()
+        CompileDownload("payload -x ")
+    End Sub
+
+    Public Sub CompileDownloadEeprom()
+        CompileDownload("payload -e ")
+    End Sub
+
+    ''' <summary>
+    ''' Compiles CatalinaFile with CatalinaCommand, loads the binary with the Loader line and shows
+    ''' its size.
+    ''' </summary>
+    Private Sub CompileDownload(ByVal Loader As String)
+        Dim myProcess As New Process()
+
+        SaveCatalina()
+
+        FileOpen(1, "C:\Program Files\Catalina\Demos\catalina.bat", OpenMode.Output)
+        PrintLine(1, CatalinaCommand)
+        PrintLine(1, Loader & Strings.Left(CatalinaFile, Len(CatalinaFile) - 2) & ".binary")
+        FileClose(1)
+
+        myProcess.StartInfo.FileName = "catalina.bat"
+        myProcess.StartInfo.WorkingDirectory = "C:\Program Files\Catalina\Demos"
+        myProcess.Start()
+        myProcess.WaitForExit()
+
+        PrintFileSize()
+
+    End Sub
 
 End Class

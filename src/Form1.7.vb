@@ -104,7 +104,7 @@ Partial Public Class Form1
     ''' The dialog result is not checked, so Cancel shows the previous ColorDialog1.Color again. Str
     ''' puts a space before positive numbers, so 255 shows as " 255".
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         ColorDialog1.ShowDialog()
         PictureBox8.BackColor = ColorDialog1.Color
         Dim palette_box As System.Drawing.Color = PictureBox8.BackColor
@@ -120,7 +120,7 @@ Partial Public Class Form1
     ''' rounds to, at saturation 0.7. Rows use lightness 1/6, 1/3, 1/2, 2/3 and 5/6. Columns run
     ''' down from 23/32 and wrap past 1/32 to 31/32.
     ''' </summary>
-    Private Sub Button20_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         Dim hue, lum, sat As Double 'Speichert korrespondierende Farbeigenschaften
         Dim pal_color As System.Drawing.Color
         hue = 0.2

@@ -2,7 +2,6 @@ Imports System.Timers
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-    Public Const WM_SETREDRAW = &HB
 
     ''' <summary>
     ''' The source image must be at least 128x96, or GetPixel throws. Only the top-left 128x96

@@ -345,7 +345,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
         Create256TV()
     End Sub
 
@@ -460,7 +460,7 @@ Partial Public Class Form1
     ''' Keeps the crop height at 0.662 of the width, rounded down, so 200 gives 132. Str adds a
     ''' leading space, which Val ignores when reading it back.
     ''' </summary>
-    Private Sub TextBox50_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox50_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox50.TextChanged
         TextBox51.Enabled = True
         TextBox51.Text = Str(Int(0.662 * Val(TextBox50.Text)))
         TextBox51.Enabled = False
@@ -471,7 +471,7 @@ Partial Public Class Form1
     ''' each 24576-byte result to one file. Start 1 and end 10 give frames 1, 3, 5, 7 and 9,
     ''' 122880 bytes in all. The crop boxes apply to every frame.
     ''' </summary>
-    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button43.Click
         ' converts all the images in the list into playable TV files
         Dim Z(24576) As Byte
         Dim filename As String
@@ -511,7 +511,7 @@ Partial Public Class Form1
     ''' Preview only; nothing is written. The picture must be at least 256 x 192 or GetPixel
     ''' throws.
     ''' </summary>
-    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         ' this operation dithers an image to the 16 colour palette
         Dim PIC(15, 3) As Integer
         Create16Palette(PIC)
@@ -560,7 +560,7 @@ Partial Public Class Form1
     ''' Preview only; nothing is written. The picture must be at least 320 x 240 or GetPixel
     ''' throws.
     ''' </summary>
-    Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
         ' this operation dithers an image to the TV palette
         Dim PIC(85, 3) As Integer
         CreateTVPalette(PIC)

@@ -1,0 +1,22 @@
+#!/bin/sh
+# Runs a command (default: the program) in the run folder, run/, with the Windows folders the
+# program uses laid out below it, the host stand-ins first on PATH and MONO_IOMAP=all.
+set -e
+REPO=$(cd "$(dirname "$0")/.." && pwd)
+RUN="$REPO/run"
+HOST="$REPO/stubs/bin/Debug/net48/WindowsHost.exe"
+mkdir -p "$RUN/bin" "$RUN/C:/Program Files/BCX/Bin" "$RUN/C:/Program Files/Catalina/Demos" \
+  "$RUN/C:/Program Files/tcc" "$RUN/c:/propeller/icons"
+cp "$REPO/stubs/blank256192.bmp" "$RUN/c:/propeller/icons/"
+# PrintFileSize's FileInfo is not mapped: it looks for this literal name.
+ln -sfn "C:/Program Files/Catalina/Demos/New.binary" "$RUN/c:\\program files\\catalina\\demos\\New.binary"
+for NAME in cat2.bat bcx.bat catalina.bat; do
+  printf '#!/bin/sh\nexec mono "%s" "$(basename "$0")" "$@"\n' "$HOST" > "$RUN/bin/$NAME"
+  chmod +x "$RUN/bin/$NAME"
+done
+cp "$HOST" "$RUN/bin/RunDll32.exe"
+chmod +x "$RUN/bin/RunDll32.exe"
+export PATH="$RUN/bin:$PATH" MONO_IOMAP=all
+cd "$RUN"
+if [ $# -eq 0 ]; then set -- mono "$REPO/src/bin/Debug/net48/WindowsApplication1.exe"; fi
+exec "$@"
