@@ -37,7 +37,7 @@ Partial Public Class Form1
             Temp = LineInput(1)
 
             ' Only the first lower-case "0b" on each line is converted.
-            i = InStr(Temp, "0b")
+            i = Strings.InStr(Temp, "0b")
             If Not (i = 0) Then
                 Temp2 = ""
                 a = i + 2
@@ -341,7 +341,7 @@ Partial Public Class Form1
 
         For one = 0 To NumberOfLines - 1
             Temp_String = RichTextBox4.Lines(one)
-            StartString = InStr(Temp_String, """")
+            StartString = Strings.InStr(Temp_String, """")
             If Not (StartString = 0) Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
@@ -366,7 +366,7 @@ Partial Public Class Form1
 
             ' Any line containing $COMMENT toggles block mode. The opening line is coloured whole,
             ' while the closing line keeps only the green from the first keyword pass.
-            If Not (InStr(Temp_String, "$COMMENT") = 0) Then
+            If Not (Strings.InStr(Temp_String, "$COMMENT") = 0) Then
                 If Comment = False Then
                     Comment = True
                 Else
@@ -382,7 +382,7 @@ Partial Public Class Form1
 
             End If
 
-            Temp = InStr(Temp_String, "'")
+            Temp = Strings.InStr(Temp_String, "'")
             If Not (Temp = 0) Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
@@ -398,7 +398,7 @@ Partial Public Class Form1
             End If
 
 
-            Temp = InStr(Temp_String, "//")
+            Temp = Strings.InStr(Temp_String, "//")
             If Not (Temp = 0) Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)

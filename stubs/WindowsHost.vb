@@ -113,7 +113,7 @@ Module WindowsHost
             Return 1
         End If
         Dim Binary As String = Path.ChangeExtension(Source, ".binary")
-        File.Copy(Source, Binary, True)
+        File.WriteAllBytes(Binary, File.ReadAllBytes(Source))
         Console.WriteLine("catalina " & String.Join(" ", Args.Take(Args.Length - 1)) & ": " & Binary & " is " & New FileInfo(Binary).Length & " bytes")
         Return 0
     End Function

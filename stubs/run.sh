@@ -8,8 +8,10 @@ HOST="$REPO/stubs/bin/Debug/net48/WindowsHost.exe"
 mkdir -p "$RUN/bin" "$RUN/C:/Program Files/BCX/Bin" "$RUN/C:/Program Files/Catalina/Demos" \
   "$RUN/C:/Program Files/tcc" "$RUN/c:/propeller/icons"
 cp "$REPO/stubs/blank256192.bmp" "$RUN/c:/propeller/icons/"
-# PrintFileSize's FileInfo is not mapped: it looks for this literal name.
-ln -sfn "C:/Program Files/Catalina/Demos/New.binary" "$RUN/c:\\program files\\catalina\\demos\\New.binary"
+# PrintFileSize's FileInfo is not mapped: it looks for this literal name, a hard link (Mono gives
+# a symbolic link's own length), which the catalina stand-in rewrites in place.
+touch "$RUN/C:/Program Files/Catalina/Demos/New.binary"
+ln -f "$RUN/C:/Program Files/Catalina/Demos/New.binary" "$RUN/c:\\program files\\catalina\\demos\\New.binary"
 for NAME in cat2.bat bcx.bat catalina.bat; do
   printf '#!/bin/sh\nexec mono "%s" "$(basename "$0")" "$@"\n' "$HOST" > "$RUN/bin/$NAME"
   chmod +x "$RUN/bin/$NAME"
