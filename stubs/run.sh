@@ -6,7 +6,9 @@ REPO=$(cd "$(dirname "$0")/.." && pwd)
 RUN="$REPO/run"
 HOST="$REPO/stubs/bin/Debug/net48/WindowsHost.exe"
 mkdir -p "$RUN/bin" "$RUN/C:/Program Files/BCX/Bin" "$RUN/C:/Program Files/Catalina/Demos" \
-  "$RUN/C:/Program Files/tcc" "$RUN/c:/propeller/icons"
+  "$RUN/C:/Program Files/tcc" "$RUN/C:/propeller/icons"
+# One drive: with two folders "c:" and "C:", Mono maps a new file's path into whichever it finds first.
+[ -e "$RUN/c:" ] || ln -s C: "$RUN/c:"
 cp "$REPO/stubs/blank256192.bmp" "$RUN/c:/propeller/icons/"
 # PrintFileSize's FileInfo is not mapped: it looks for this literal name, a hard link (Mono gives
 # a symbolic link's own length), which the catalina stand-in rewrites in place.
