@@ -2,6 +2,7 @@
 ''' The BCX Basic tab's templates and colouring, and the PASM tab's template.
 ''' </summary>
 Public Class EditorTests
+    Inherits InRunFolder
 
     <Theory>
     <InlineData("Button32", "catalina -lcx -lm -x5 -M 128k -D DRACBLADE -D VGA_HIRES", "XMM=True")>

@@ -1,11 +1,21 @@
 ''' <summary>
-''' Starts the program's main form as its start does, in the run folder that stubs/run.sh lays
-''' out (run/ at the top of the checkout), and reaches its parts by name.
+''' Every test works in the run folder that stubs/run.sh lays out (run/ at the top of the
+''' checkout), whatever test runs first.
+''' </summary>
+Public MustInherit Class InRunFolder
+
+    Protected Sub New()
+        Environment.CurrentDirectory = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../run"))
+    End Sub
+
+End Class
+
+''' <summary>
+''' Starts the program's main form as its start does and reaches its parts by name.
 ''' </summary>
 Module Ide
 
     Function Start() As Form1
-        Environment.CurrentDirectory = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../run"))
         Dim Application As Type = GetType(Form1).Assembly.GetType("WindowsApplication1.My.MyApplication")
         Dim Started As Object = Activator.CreateInstance(Application, True)
         Application.GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Started, Nothing)

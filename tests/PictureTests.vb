@@ -3,6 +3,7 @@
 ''' they rest on.
 ''' </summary>
 Public Class PictureTests
+    Inherits InRunFolder
 
     Const Icons As String = "c:/propeller/icons/"
 

@@ -2,6 +2,7 @@
 ''' The BCX Basic tab's BCX to C to Catalina (or Tiny C) pipeline, through the host stand-ins.
 ''' </summary>
 Public Class PipelineTests
+    Inherits InRunFolder
 
     Const Demos As String = "C:/Program Files/Catalina/Demos/"
     Const Bin As String = "C:/Program Files/BCX/Bin/"

@@ -1,6 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartTests
+    Inherits InRunFolder
 
     <Fact>
     Public Sub StartBuildsTheMainFormWithItsTenTabs()
