@@ -681,17 +681,14 @@ Partial Public Class Form1
             If StrUpper = True Then
                 SaveFlag = Str_upper_declare(Temp, SaveFlag)
                 SaveFlag = Str_upper(Temp, SaveFlag)
-            ElseIf Add_itoa = True Then
-                SaveFlag = Add_itoa_declare(Temp, SaveFlag)
-                SaveFlag = Add_itoa_code(Temp, SaveFlag)
             End If
             If SaveFlag = True Then PrintLine(2, Temp)
         Loop
         FileClose(1)
         FileClose(2)
 
-        'strupr took the banners, so itoa goes in with a second pass
-        If StrUpper = True And Add_itoa = True Then
+        'itoa starts at the same banners as strupr, so it goes in with a pass of its own
+        If Add_itoa = True Then
             FileOpen(1, Patched, OpenMode.Input)
             Patched = "C:\Program Files\BCX\Bin\Cat5.c"
             FileOpen(2, Patched, OpenMode.Output)
