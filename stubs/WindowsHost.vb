@@ -38,7 +38,12 @@ Module WindowsHost
                 Case Else
                     Dim Program As String = Path.Combine(".", Words(0))
                     If Not File.Exists(Program) Then Program = Words(0)
-                    Result = Run(Program, Rest)
+                    Try
+                        Result = Run(Program, Rest)
+                    Catch NotFound As ComponentModel.Win32Exception When NotFound.NativeErrorCode = 2
+                        Console.WriteLine("'" & Words(0) & "' is not recognized as an internal or external command, operable program or batch file.")
+                        Result = 9009
+                    End Try
             End Select
         Next
         Return Result
