@@ -21,7 +21,7 @@ Partial Public Class Form1
             PrintLine(2, "   register int i = strlen(S);")
             PrintLine(2, "   char *strtmp=BCX_TmpStr(i);")
             PrintLine(2, "   while(*S==32 || *S==9 || *S==10 || *S==11 || *S==13)")
-            PrintLine(2, "      S++;")
+            PrintLine(2, "      S++, i--;")
             PrintLine(2, "   while( i>0 && (S[i-1]==32 || S[i-1]==9 || S[i-1]==10 || S[i-1]==11 || S[i-1]==13))")
             PrintLine(2, "      i--;")
             PrintLine(2, "   strtmp=BCX_TmpStr(i);")

@@ -26,6 +26,7 @@ Partial Public Class Form1
         Dim LastBit As Integer
         Dim Nibble As String
         Dim HexDigit As String
+        Dim Literal As System.Text.RegularExpressions.Match
 
         ' File numbers 1 and 2 must not already be open. The other routines here also use them and
         ' close them before returning.
@@ -36,8 +37,10 @@ Partial Public Class Form1
 
             Temp = LineInput(1)
 
-            ' Only the first lower-case "0b" on each line is converted.
-            i = Strings.InStr(Temp, "0b")
+            ' Only the first lower-case "0b" on each line that starts a binary number is converted:
+            ' one inside a word or hex number (0x0b), or with no binary digit after it, is not.
+            Literal = System.Text.RegularExpressions.Regex.Match(Temp, "\b0b[01_]")
+            i = If(Literal.Success, Literal.Index + 1, 0)
             If Not (i = 0) Then
                 Temp2 = ""
                 a = i + 2
@@ -377,6 +380,8 @@ Partial Public Class Form1
             If Comment = True Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
+                ' The last line has no next line (-1), so its block comment runs to the end.
+                If StartCommentPoint2 = -1 Then StartCommentPoint2 = RichTextBox4.TextLength
                 RichTextBox4.Select(StartCommentPoint, StartCommentPoint2 - StartCommentPoint)
                 RichTextBox4.SelectionColor = Color.Green
 
@@ -490,11 +495,11 @@ Partial Public Class Form1
         Do While Not EOF(1)
             Temp = LineInput(1)
             ' For these two headers, the next eight lines are read and dropped and replaced by an
-            ' empty body. The body must be exactly eight lines, and reading past the end of the
-            ' file throws.
+            ' empty body. The body must be exactly eight lines; the end of the file ends the skip.
             If Strings.Left(Temp, 18) = "void clearscreen()" Or Strings.Left(Temp, 23) = "void WhiteOnBlue (void)" Then
                 PrintLine(2, Temp)
                 For Counter = 1 To 8
+                    If EOF(1) Then Exit For
                     Temp = LineInput(1)
                 Next
                 PrintLine(2, "  {")
@@ -600,15 +605,15 @@ Partial Public Class Form1
 
         Do While Not EOF(1)
             Temp = LineInput(1)
-            ' The line after an opening $COMMAND is the command. Lines up to an exact "$COMMAND"
-            ' line are skipped and not copied, and without that closing line the read runs past
-            ' the end of the file and throws. Only the last block's command is returned.
+            ' The line after an opening $COMMAND is the command. Lines up to the closing $COMMAND
+            ' line, or to the end of the file, are skipped and not copied. Only the last block's
+            ' command is returned.
             If Strings.Left(Temp, 8) = "$COMMAND" Then
                 Return_this = LineInput(1)
                 ' Drops the last four characters of BigBasicFile and adds ".c", e.g. "New.bas"
                 ' gives "New.c". BigBasicFile must hold at least four characters.
                 Return_this = Return_this + " " + Strings.Left(BigBasicFile, Len(BigBasicFile) - 4) + ".c"
-                Do While Not (LineInput(1) = "$COMMAND")
+                Do While Not (EOF(1) OrElse Strings.Left(LineInput(1), 8) = "$COMMAND")
 
                 Loop
             Else

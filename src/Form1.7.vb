@@ -225,7 +225,7 @@ Partial Public Class Form1
         PictureBox94.BackColor = Color.FromArgb(255, 0, 0, 0)
         PictureBox95.BackColor = Color.FromArgb(255, 51, 51, 51)
         PictureBox96.BackColor = Color.FromArgb(255, 102, 102, 102)
-        PictureBox97.BackColor = Color.FromArgb(255, 153, 153, 152)
+        PictureBox97.BackColor = Color.FromArgb(255, 153, 153, 153)
         PictureBox98.BackColor = Color.FromArgb(255, 204, 204, 204)
         PictureBox99.BackColor = Color.FromArgb(255, 255, 255, 255)
 
@@ -261,8 +261,14 @@ Partial Public Class Form1
         ' The folder and file name fields are joined as typed; no separator is added.
         source_picture_name = TextBox31.Text + TextBox32.Text
         prop_stream = New IO.FileStream(source_picture_name, IO.FileMode.Open)
-        bit_map_img = Image.FromStream(prop_stream)
-        prop_stream.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = Image.FromStream(prop_stream)
+                bit_map_img = New Bitmap(Decoded)
+            End Using
+        Finally
+            prop_stream.Close()
+        End Try
 
         PictureBox89.Image = bit_map_img
 
@@ -589,87 +595,98 @@ Partial Public Class Form1
 
         prop_stream_2 = New IO.FileStream(page_name, IO.FileMode.Create, IO.FileAccess.Write)
 
-        For filenr = file_start To file_end Step 1
+        Try
+            For filenr = file_start To file_end Step 1
 
-            source_picture_name = TextBox10.Text + TextBox11.Text
+                source_picture_name = TextBox10.Text + TextBox11.Text
 
-            ' Pads the frame number to the length of the start field's text: start "0007" and
-            ' frame 12 give "0012".
-            filenr_string = Microsoft.VisualBasic.Right("000000" + Trim(Str(filenr)), Len(TextBox12.Text))
-            Label25.Text = filenr_string
+                ' Pads the frame number to the length of the start field's text: start "0007" and
+                ' frame 12 give "0012".
+                filenr_string = Microsoft.VisualBasic.Right("000000" + Trim(Str(filenr)), Len(TextBox12.Text))
+                Label25.Text = filenr_string
 
-            source_picture_name = source_picture_name + filenr_string + ".bmp"
-            '********************
-            prop_stream = New IO.FileStream(source_picture_name, IO.FileMode.Open)
-            bit_map_img = Image.FromStream(prop_stream)
-            prop_stream.Close()
-            PictureBox4.Image = bit_map_img
-            sat_val = New Bitmap(PictureBox4.Image)
+                source_picture_name = source_picture_name + filenr_string + ".bmp"
+                '********************
+                prop_stream = New IO.FileStream(source_picture_name, IO.FileMode.Open)
+                Try
+                    ' A copy, so that the picture no longer needs the stream closed below
+                    Using Decoded As Image = Image.FromStream(prop_stream)
+                        bit_map_img = New Bitmap(Decoded)
+                    End Using
+                Finally
+                    prop_stream.Close()
+                End Try
+                PictureBox4.Image = bit_map_img
+                sat_val = New Bitmap(PictureBox4.Image)
 
-            img_2 = New Bitmap(x_acht + 1, y_acht + 1)
+                img_2 = New Bitmap(x_acht + 1, y_acht + 1)
 
-            g_1 = Graphics.FromImage(img_2)
+                g_1 = Graphics.FromImage(img_2)
 
-            ' Drawing into 129×97 scales the whole source so its last column and row fall just
-            ' past the 128×96 bitmap and are clipped.
-            g_1.DrawImage(sat_val, 0, 0, img_2.Width + 1, img_2.Height + 1)
+                ' Drawing into 129×97 scales the whole source so its last column and row fall just
+                ' past the 128×96 bitmap and are clipped.
+                g_1.DrawImage(sat_val, 0, 0, img_2.Width + 1, img_2.Height + 1)
 
-            PictureBox7.Image = img_2
+                PictureBox7.Image = img_2
 
-            g_1.Dispose()
-
-
-            img_1 = New Bitmap(PictureBox7.Image)
-
-            '****************************
-
-            For y = 0 To y_acht Step 1
-                For x = 0 To x_acht Step 1
-
-                    pax = img_1.GetPixel(x, y)
-
-                    col_ar(x, y, 0) = pax.R
-                    col_ar(x, y, 1) = pax.G
-                    col_ar(x, y, 2) = pax.B
-                    col_ar(x, y, 3) = 27
-
-                Next
-            Next
+                g_1.Dispose()
+                sat_val.Dispose()
 
 
-            For y = 0 To y_acht Step 1
-                For x = 0 To x_acht Step 1
+                img_1 = New Bitmap(PictureBox7.Image)
 
-                    For byte_offset = 0 To 2 Step 1
+                '****************************
 
-                        col_ar(x, y, 3) = RGB_to_PropTV(col_ar(x, y, 0), col_ar(x, y, 1), col_ar(x, y, 2))
+                For y = 0 To y_acht Step 1
+                    For x = 0 To x_acht Step 1
+
+                        pax = img_1.GetPixel(x, y)
+
+                        col_ar(x, y, 0) = pax.R
+                        col_ar(x, y, 1) = pax.G
+                        col_ar(x, y, 2) = pax.B
+                        col_ar(x, y, 3) = 27
 
                     Next
-
                 Next
+                img_1.Dispose()
+
+
+                For y = 0 To y_acht Step 1
+                    For x = 0 To x_acht Step 1
+
+                        For byte_offset = 0 To 2 Step 1
+
+                            col_ar(x, y, 3) = RGB_to_PropTV(col_ar(x, y, 0), col_ar(x, y, 1), col_ar(x, y, 2))
+
+                        Next
+
+                    Next
+                Next
+
+                c = 0
+
+                For y = 0 To y_acht Step 1
+                    For x = 0 To x_acht Step 1
+
+                        home_ar(c) = col_ar(x, y, 3)
+                        c = c + 1
+
+                    Next
+                Next
+
+                ' Lets Label25 and the picture boxes repaint between frames.
+                Application.DoEvents()
+
+                ' Every frame adds exactly 12288 bytes, so frame n starts at byte (n - file_start) *
+                ' 12288 of the one output file, which FileMode.Create empties first.
+                prop_stream_2.Write(home_ar, 0, 128 * 96)
+
             Next
 
-            c = 0
-
-            For y = 0 To y_acht Step 1
-                For x = 0 To x_acht Step 1
-
-                    home_ar(c) = col_ar(x, y, 3)
-                    c = c + 1
-
-                Next
-            Next
-
-            ' Lets Label25 and the picture boxes repaint between frames.
-            Application.DoEvents()
-
-            ' Every frame adds exactly 12288 bytes, so frame n starts at byte (n - file_start) *
-            ' 12288 of the one output file, which FileMode.Create empties first.
-            prop_stream_2.Write(home_ar, 0, 128 * 96)
-
-        Next
-
-        prop_stream_2.Close()
+        Finally
+            prop_stream_2.Close()
+        End Try
 
     End Sub
 

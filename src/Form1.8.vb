@@ -18,8 +18,14 @@ Partial Public Class Form1
         FilePath = TextBox23.Text & TextBox22.Text
         filestream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open)
         Dim img As Image
-        img = Image.FromStream(filestream)
-        filestream.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = Image.FromStream(filestream)
+                img = New Bitmap(Decoded)
+            End Using
+        Finally
+            filestream.Close()
+        End Try
         PictureBox91.Image = img
         Dim Bitmap1 As New Bitmap(PictureBox91.Image)
         Dim pic As Color
@@ -32,6 +38,7 @@ Partial Public Class Form1
                 PROPtv(i, f, 3) = 0
             Next i
         Next f
+        Bitmap1.Dispose()
         For f = 0 To SizeY
             For i = 0 To SizeX
                 For j = 0 To 2
@@ -76,15 +83,16 @@ Partial Public Class Form1
         Dim LocRed As Byte
         Dim PalPositionXBMP As Long
         Dim PalPositionYBMP As Long
-        Dim BMPFileToPass(100000) As Byte
+        Dim BMPFileToPass() As Byte
         Dim FilePath As String
         Dim filestream As System.IO.FileStream
         FilePath = TextBox24.Text
         filestream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open, IO.FileAccess.Read)
         ' Reading starts at index 1, so buffer index n holds file byte n-1 and every header offset
-        ' below is one more than its BMP file offset. At most 100000 bytes are read; anything
-        ' after that is not loaded.
-        filestream.Read(BMPFileToPass, 1, 100000)
+        ' below is one more than its BMP file offset. The buffer holds the whole file, and at
+        ' least 100000 bytes, which are zero past the file's end.
+        ReDim BMPFileToPass(Math.Max(100000, filestream.Length))
+        filestream.Read(BMPFileToPass, 1, BMPFileToPass.Length - 1)
         filestream.Close()
 
         StructLen = BMPFileToPass(3) + BMPFileToPass(4) * 256 + BMPFileToPass(5) * 65536 + BMPFileToPass(6) * 256 * 65536
@@ -394,8 +402,14 @@ Partial Public Class Form1
         FilePath = TextBox23.Text & TextBox22.Text
         filestream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open)
         Dim img As Image
-        img = Image.FromStream(filestream)
-        filestream.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = Image.FromStream(filestream)
+                img = New Bitmap(Decoded)
+            End Using
+        Finally
+            filestream.Close()
+        End Try
         PictureBox91.Image = img
         Dim Bitmap1 As New Bitmap(PictureBox91.Image)
         Dim pic As Color
@@ -408,6 +422,7 @@ Partial Public Class Form1
                 PROPtv(i, f, 3) = 0
             Next i
         Next f
+        Bitmap1.Dispose()
         For f = 0 To SizeY
             For i = 0 To SizeX
                 For j = 0 To 2

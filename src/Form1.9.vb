@@ -61,8 +61,14 @@ Partial Public Class Form1
         ' first the top layer image
         fname2 = TextBox31.Text + TextBox32.Text
         fs = New FileStream(fname2, FileMode.Open)
-        Image6 = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
+                Image6 = New Bitmap(Decoded)
+            End Using
+        Finally
+            fs.Close()
+        End Try
         PictureBox100.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox100.Image) ' makes a map of the image to work with
         For DD = 0 To (YY)
@@ -283,65 +289,76 @@ Partial Public Class Form1
         Dim StartNo As Integer = Val(TextBox12.Text)
         EndNo = Val(TextBox13.Text)
         fsout = New FileStream(fname, FileMode.Create, FileAccess.Write)
-        For DD = StartNo To EndNo
+        Try
+            For DD = StartNo To EndNo
 
-            Dim ad As String
-            ad = TextBox10.Text + TextBox11.Text
-            Dim mm As String
-            ' The number is padded to the length of the start box text, so with "0001" typed
-            ' frame 37 becomes "0037". Str puts a leading space before positive numbers, hence
-            ' Trim.
-            mm = Strings.Right("000000" + Trim(Str(DD)), Len(TextBox12.Text))
-            Label25.Text = mm
-            ad = ad + mm + ".bmp"
-            fs = New FileStream(ad, FileMode.Open)
-            Dim Image6 As System.Drawing.Image
-            Image6 = System.Drawing.Image.FromStream(fs)
-            fs.Close()
-            PictureBox4.Image = Image6
-            Dim Newmap As New Bitmap(Me.PictureBox4.Image) ' makes a map of the image to work with
-            ' we need to create a standard size image for a picture box
-            Dim Nubit As New Bitmap(XX + 1, YY + 1)
-            Dim gr As Graphics
-            gr = Graphics.FromImage(Nubit)
-            ' The destination is one pixel larger than Nubit; the extra row and column fall
-            ' outside and are clipped.
-            gr.DrawImage(Newmap, 0, 0, Nubit.Width + 1, Nubit.Height + 1)
-            PictureBox7.Image = Nubit
-            gr.Dispose()
-            Dim NewBit As New Bitmap(Me.PictureBox7.Image)
-            For DY = 0 To (YY)
-                For DX = 0 To (XX)
-                    P = NewBit.GetPixel(DX, DY)  ' read the color of the pixel
-                    'image1 is an array of real numbers to keep accumulated errors
-                    Image1(DX, DY, 0) = CInt(P.R)
-                    Image1(DX, DY, 1) = CInt(P.G)
-                    Image1(DX, DY, 2) = CInt(P.B)
-                Next DX
-            Next DY
-            FloydSteinberg(TVPalette, 85, Image1, XX, YY)
-            ' We now have processed the image and can write that with the sync bit to the TV array
-            FT = 0
-            For DY = 0 To (YY)
-                For DX = 0 To (XX)
-                    Dim R As Double
-                    Dim G As Double
-                    Dim B As Double
-                    Dim PaletteEntry As Integer
-                    ' sets the new pixel to nearest pixel color
-                    R = Image1(DX, DY, 0)
-                    G = Image1(DX, DY, 1)
-                    B = Image1(DX, DY, 2)
-                    PaletteEntry = FindNearestColor(TVPalette, 85, R, G, B)
-                    TV(FT) = TVPalette(PaletteEntry, 3)
-                    FT = FT + 1
-                Next DX
-            Next DY
-            ' Lets the form repaint Label25 and the previews between frames.
-            Application.DoEvents()
-            fsout.Write(TV, 0, 12288) ' write it out
-        Next DD
-        fsout.Close()
+                Dim ad As String
+                ad = TextBox10.Text + TextBox11.Text
+                Dim mm As String
+                ' The number is padded to the length of the start box text, so with "0001" typed
+                ' frame 37 becomes "0037". Str puts a leading space before positive numbers, hence
+                ' Trim.
+                mm = Strings.Right("000000" + Trim(Str(DD)), Len(TextBox12.Text))
+                Label25.Text = mm
+                ad = ad + mm + ".bmp"
+                fs = New FileStream(ad, FileMode.Open)
+                Dim Image6 As System.Drawing.Image
+                Try
+                    ' A copy, so that the picture no longer needs the stream closed below
+                    Using Decoded As Image = System.Drawing.Image.FromStream(fs)
+                        Image6 = New Bitmap(Decoded)
+                    End Using
+                Finally
+                    fs.Close()
+                End Try
+                PictureBox4.Image = Image6
+                Dim Newmap As New Bitmap(Me.PictureBox4.Image) ' makes a map of the image to work with
+                ' we need to create a standard size image for a picture box
+                Dim Nubit As New Bitmap(XX + 1, YY + 1)
+                Dim gr As Graphics
+                gr = Graphics.FromImage(Nubit)
+                ' The destination is one pixel larger than Nubit; the extra row and column fall
+                ' outside and are clipped.
+                gr.DrawImage(Newmap, 0, 0, Nubit.Width + 1, Nubit.Height + 1)
+                PictureBox7.Image = Nubit
+                gr.Dispose()
+                Newmap.Dispose()
+                Dim NewBit As New Bitmap(Me.PictureBox7.Image)
+                For DY = 0 To (YY)
+                    For DX = 0 To (XX)
+                        P = NewBit.GetPixel(DX, DY)  ' read the color of the pixel
+                        'image1 is an array of real numbers to keep accumulated errors
+                        Image1(DX, DY, 0) = CInt(P.R)
+                        Image1(DX, DY, 1) = CInt(P.G)
+                        Image1(DX, DY, 2) = CInt(P.B)
+                    Next DX
+                Next DY
+                NewBit.Dispose()
+                FloydSteinberg(TVPalette, 85, Image1, XX, YY)
+                ' We now have processed the image and can write that with the sync bit to the TV array
+                FT = 0
+                For DY = 0 To (YY)
+                    For DX = 0 To (XX)
+                        Dim R As Double
+                        Dim G As Double
+                        Dim B As Double
+                        Dim PaletteEntry As Integer
+                        ' sets the new pixel to nearest pixel color
+                        R = Image1(DX, DY, 0)
+                        G = Image1(DX, DY, 1)
+                        B = Image1(DX, DY, 2)
+                        PaletteEntry = FindNearestColor(TVPalette, 85, R, G, B)
+                        TV(FT) = TVPalette(PaletteEntry, 3)
+                        FT = FT + 1
+                    Next DX
+                Next DY
+                ' Lets the form repaint Label25 and the previews between frames.
+                Application.DoEvents()
+                fsout.Write(TV, 0, 12288) ' write it out
+            Next DD
+        Finally
+            fsout.Close()
+        End Try
 
     End Sub
 
@@ -363,8 +380,14 @@ Partial Public Class Form1
         Dim fs As FileStream
         fname2 = TextBox46.Text + TextBox47.Text
         fs = New FileStream(fname2, FileMode.Open)
-        Image6 = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
+                Image6 = New Bitmap(Decoded)
+            End Using
+        Finally
+            fs.Close()
+        End Try
         PictureBox104.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox104.Image)
         Dim X1 As Integer
@@ -478,33 +501,36 @@ Partial Public Class Form1
         Dim FS As FileStream
         filename = TextBox46.Text + TextBox56.Text
         FS = New FileStream(filename, FileMode.Create, FileAccess.Write)
-        ' Must be set before Create256TV runs, so it writes to the same path that filename2
-        ' reads back. The temporary file is overwritten for each frame.
-        TextBox52.Text = "temp.tv"
-        Dim filename2 As String
-        filename2 = TextBox46.Text + "temp.tv"
-        Dim s, en, c As Integer
-        s = Val(TextBox54.Text)
-        en = Val(TextBox55.Text)
-        For c = s To en Step 2
+        Try
+            ' Must be set before Create256TV runs, so it writes to the same path that filename2
+            ' reads back. The temporary file is overwritten for each frame.
+            TextBox52.Text = "temp.tv"
+            Dim filename2 As String
+            filename2 = TextBox46.Text + "temp.tv"
+            Dim s, en, c As Integer
+            s = Val(TextBox54.Text)
+            en = Val(TextBox55.Text)
+            For c = s To en Step 2
 
-            Dim mn, mm As String
-            mn = TextBox53.Text
-            ' Padded to the length of the start box text, as in Button41.
-            mm = Strings.Right("000000" + Trim(Str(c)), Len(TextBox54.Text))
-            mn = mn + mm + ".bmp"
-            ' Create256TV reads its input name from this box, prefixed by TextBox46.
-            TextBox47.Text = mn
-            Create256TV()
-            Dim NFS As FileStream
-            NFS = New FileStream(filename2, FileMode.Open, FileAccess.Read)
-            NFS.Read(Z, 0, 24576)
-            NFS.Close()
-            FS.Write(Z, 0, 24576)
-            Application.DoEvents()
-            Label104.Text = Str(c)
-        Next c
-        FS.Close()
+                Dim mn, mm As String
+                mn = TextBox53.Text
+                ' Padded to the length of the start box text, as in Button41.
+                mm = Strings.Right("000000" + Trim(Str(c)), Len(TextBox54.Text))
+                mn = mn + mm + ".bmp"
+                ' Create256TV reads its input name from this box, prefixed by TextBox46.
+                TextBox47.Text = mn
+                Create256TV()
+                Dim NFS As FileStream
+                NFS = New FileStream(filename2, FileMode.Open, FileAccess.Read)
+                NFS.Read(Z, 0, 24576)
+                NFS.Close()
+                FS.Write(Z, 0, 24576)
+                Application.DoEvents()
+                Label104.Text = Str(c)
+            Next c
+        Finally
+            FS.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -532,8 +558,14 @@ Partial Public Class Form1
         Dim Image1(XX, YY, 3) As Double
 
         Dim Image6 As System.Drawing.Image
-        Image6 = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
+                Image6 = New Bitmap(Decoded)
+            End Using
+        Finally
+            fs.Close()
+        End Try
         PictureBox107.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox107.Image)
         For DY = 0 To (YY)
@@ -581,8 +613,14 @@ Partial Public Class Form1
         Dim Image1(XX, YY, 3) As Double
 
         Dim Image6 As System.Drawing.Image
-        Image6 = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Try
+            ' A copy, so that the picture no longer needs the stream closed below
+            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
+                Image6 = New Bitmap(Decoded)
+            End Using
+        Finally
+            fs.Close()
+        End Try
         PictureBox110.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox110.Image)
         For DY = 0 To (YY)

@@ -30,12 +30,14 @@ Public Class EditorTests
     Public Sub ColorRecoloursTypedBasic()
         Using Form = Ide.Start()
             Dim Editor As RichTextBox = Ide.Part(Form, "RichTextBox4")
-            Editor.Text = "dim a as integer" & vbLf & "print ""hello"" ' greet" & vbLf
+            Editor.Text = "dim a as integer" & vbLf & "print ""hello"" ' greet" & vbLf & "$COMMENT" & vbLf & "still open"
             Ide.Click(Form, "Button28")
-            Assert.Equal("Dim a As integer" & vbLf & "Print ""hello"" ' greet" & vbLf, Editor.Text)
+            Assert.Equal("Dim a As integer" & vbLf & "Print ""hello"" ' greet" & vbLf & "$COMMENT" & vbLf & "still open", Editor.Text)
             Editor.Select(Editor.Text.IndexOf("hello"), 1)
             Assert.Equal(Color.Red.ToArgb(), Editor.SelectionColor.ToArgb())
             Editor.Select(Editor.Text.IndexOf("greet"), 1)
+            Assert.Equal(Color.Green.ToArgb(), Editor.SelectionColor.ToArgb())
+            Editor.Select(Editor.Text.IndexOf("open"), 1)
             Assert.Equal(Color.Green.ToArgb(), Editor.SelectionColor.ToArgb())
         End Using
     End Sub

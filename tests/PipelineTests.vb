@@ -37,7 +37,7 @@ Public Class PipelineTests
 
     <Fact>
     Public Sub CompileMenuTakesTheTypedC()
-        Dim Code As String = "#include <stdio.h>" & vbLf & "int main() { printf(""typed\n""); return 0; }" & vbLf
+        Dim Code As String = "#include <stdio.h>" & vbLf & "int main() { printf(""typed\n""); return 0; }" & vbLf & "void clearscreen()" & vbLf & "{" & vbLf & "}" & vbLf
         File.Delete("C:/Program Files/tcc/cat2")
         Using Form = Ide.Start()
             Ide.Part(Form, "RichTextBox1").Text = Code
@@ -64,11 +64,11 @@ Public Class PipelineTests
 
     <Fact>
     Public Sub BinaryPreprocessorTurnsTheFirstBinaryLiteralIntoHex()
-        File.WriteAllLines(Bin & "In.bas", {"a = 0b1_0100 + 1", "x = 0b101 : y = 0b11", "Print ""none"""})
+        File.WriteAllLines(Bin & "In.bas", {"a = 0b1_0100 + 1", "c = 0b2", "x = 0b101 : y = 0b11", "b = 0x0b + 0b11", "Print ""none"""})
         Using Form = Ide.Start()
             Form.BinaryPreprocessor("In.bas", "Out.bas")
         End Using
-        Assert.Equal({"a = 0x00000014 + 1", "x = 0x00000005 : y = 0b11", "Print ""none"""}, File.ReadAllLines(Bin & "Out.bas"))
+        Assert.Equal({"a = 0x00000014 + 1", "c = 0b2", "x = 0x00000005 : y = 0b11", "b = 0x0b + 0x00000003", "Print ""none"""}, File.ReadAllLines(Bin & "Out.bas"))
     End Sub
 
     <Fact>
@@ -77,8 +77,12 @@ Public Class PipelineTests
         Using Form = Ide.Start()
             Form.BigBasicFile = "Demo.bas"
             Assert.Equal("catalina -lc Demo.c", Form.ExtractCommand("In.bas", "Out.bas"))
+            Assert.Equal({"#include <stdio.h>", "Print ""x"""}, File.ReadAllLines(Bin & "Out.bas"))
+            ' A closing line with spaces after it, and a block still open at the end.
+            File.WriteAllLines(Bin & "In.bas", {"$COMMAND", "catalina -lc", "$COMMAND  ", "Print ""y""", "$COMMAND", "catalina -lcx"})
+            Assert.Equal("catalina -lcx Demo.c", Form.ExtractCommand("In.bas", "Out.bas"))
         End Using
-        Assert.Equal({"#include <stdio.h>", "Print ""x"""}, File.ReadAllLines(Bin & "Out.bas"))
+        Assert.Equal({"Print ""y"""}, File.ReadAllLines(Bin & "Out.bas"))
     End Sub
 
     <Fact>
@@ -150,7 +154,7 @@ Public Class PipelineTests
         End Try
         Dim C As String() = File.ReadAllLines(Demos & "New.c")
         Assert.DoesNotContain("old body line", C)
-        For Each Line In Translation.Where(Function(Kept) Kept.StartsWith("kept after ")).Concat({"char *trim (char *S)",
+        For Each Line In Translation.Where(Function(Kept) Kept.StartsWith("kept after ")).Concat({"char *trim (char *S)", "      S++, i--;",
                 "   return (char*)memcpy(strtmp,S,i);", "char *MakeLCaseTbl (void) {", "int     instr(char*,char*,int,int);",
                 "char*   chr(int);", "char*   mid (char*, int, int);", "char*   lpad (char*,int,int);", "char *chr (int a)",
                 "  return (char*)memcpy(strtmp,S,tmplen);", "  return (char*)memset(strtmp,a,count);"})
