@@ -609,7 +609,7 @@ Partial Public Class Form1
             ' line, or to the end of the file, are skipped and not copied. Only the last block's
             ' command is returned.
             If Strings.Left(Temp, 8) = "$COMMAND" Then
-                Return_this = LineInput(1)
+                Return_this = If(EOF(1), "", LineInput(1))
                 ' Drops the last four characters of BigBasicFile and adds ".c", e.g. "New.bas"
                 ' gives "New.c". BigBasicFile must hold at least four characters.
                 Return_this = Return_this + " " + Strings.Left(BigBasicFile, Len(BigBasicFile) - 4) + ".c"
