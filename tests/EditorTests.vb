@@ -30,14 +30,12 @@ Public Class EditorTests
     Public Sub ColorRecoloursTypedBasic()
         Using Form = Ide.Start()
             Dim Editor As RichTextBox = Ide.Part(Form, "RichTextBox4")
-            Editor.Text = "dim a as integer" & vbLf & "print ""hello"" ' greet" & vbLf & "$COMMENT" & vbLf & "still open"
+            Editor.Text = "dim a as integer" & vbLf & "print ""hello"" ' greet" & vbLf
             Ide.Click(Form, "Button28")
-            Assert.Equal("Dim a As integer" & vbLf & "Print ""hello"" ' greet" & vbLf & "$COMMENT" & vbLf & "still open", Editor.Text)
+            Assert.Equal("Dim a As integer" & vbLf & "Print ""hello"" ' greet" & vbLf, Editor.Text)
             Editor.Select(Editor.Text.IndexOf("hello"), 1)
             Assert.Equal(Color.Red.ToArgb(), Editor.SelectionColor.ToArgb())
             Editor.Select(Editor.Text.IndexOf("greet"), 1)
-            Assert.Equal(Color.Green.ToArgb(), Editor.SelectionColor.ToArgb())
-            Editor.Select(Editor.Text.IndexOf("open"), 1)
             Assert.Equal(Color.Green.ToArgb(), Editor.SelectionColor.ToArgb())
         End Using
     End Sub

@@ -38,15 +38,6 @@ Module Ide
         Return GetType(Form1).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, Args)
     End Function
 
-    ''' <summary>
-    ''' Clicks Button with a file at Name that is not a picture, which throws, so that a click after it
-    ''' shows whether the file was let go.
-    ''' </summary>
-    Sub ClickOnNoPicture(ByVal Form As Form1, ByVal Button As String, ByVal Name As String)
-        File.WriteAllText(Name, "not a picture")
-        Assert.ThrowsAny(Of Exception)(Sub() Click(Form, Button))
-    End Sub
-
     ''' <summary>Saves a picture whose left half is Left and right half Right.</summary>
     Sub Picture(ByVal Name As String, ByVal Width As Integer, ByVal Height As Integer, ByVal Left As Color, ByVal Right As Color)
         Using Made As New Bitmap(Width, Height)

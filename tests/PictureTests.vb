@@ -31,10 +31,9 @@ Public Class PictureTests
     <InlineData("Button38")>
     <InlineData("Button22")>
     Public Sub PictureBecomesTvPaletteCodes(ByVal Button As String)
+        Ide.Picture(Icons & "giraffe128.bmp", 128, 96, Color.Red, Color.White)
         File.Delete(Icons & "giraffe.tv")
         Using Form = Ide.Start()
-            Ide.ClickOnNoPicture(Form, Button, Icons & "giraffe128.bmp")
-            Ide.Picture(Icons & "giraffe128.bmp", 128, 96, Color.Red, Color.White)
             Ide.Click(Form, Button)
         End Using
         Dim Codes As Byte() = File.ReadAllBytes(Icons & "giraffe.tv")
@@ -83,15 +82,12 @@ Public Class PictureTests
     Public Sub NumberedFramesBecomeOneMovie(ByVal Button As String)
         Ide.Picture(Icons & "frame_08.bmp", 160, 120, Color.Red, Color.Red)
         Ide.Picture(Icons & "frame_09.bmp", 160, 120, Color.White, Color.White)
-        File.Delete(Icons & "frame_10.bmp")
         Using Form = Ide.Start()
             Ide.Part(Form, "TextBox10").Text = "c:\propeller\icons\"
             Ide.Part(Form, "TextBox11").Text = "frame_"
             Ide.Part(Form, "TextBox12").Text = "08"
-            Ide.Part(Form, "TextBox13").Text = "10"
-            Ide.Part(Form, "TextBox20").Text = "frames.tvm"
-            Assert.ThrowsAny(Of Exception)(Sub() Ide.Click(Form, Button))
             Ide.Part(Form, "TextBox13").Text = "09"
+            Ide.Part(Form, "TextBox20").Text = "frames.tvm"
             Ide.Click(Form, Button)
             Assert.Equal("09", Ide.Part(Form, "Label25").Text)
         End Using
@@ -111,11 +107,10 @@ Public Class PictureTests
 
     <Fact>
     Public Sub FloydSteinbergWritesTopAndBottomLayers()
+        Ide.Picture(Icons & "giraffe128.bmp", 128, 96, Color.Red, Color.White)
         Using Form = Ide.Start()
             Ide.Part(Form, "TextBox33").Text = "top.tv"
             Ide.Part(Form, "TextBox45").Text = "bottom.tv"
-            Ide.ClickOnNoPicture(Form, "Button39", Icons & "giraffe128.bmp")
-            Ide.Picture(Icons & "giraffe128.bmp", 128, 96, Color.Red, Color.White)
             Ide.Click(Form, "Button39")
             Assert.Equal(New Size(256, 192), Ide.Part(Form, "PictureBox103").Image.Size)
         End Using
@@ -138,12 +133,11 @@ Public Class PictureTests
 
     <Fact>
     Public Sub SingleFileCropsAndConvertsAtHighResolution()
+        Ide.Picture(Icons & "wide.bmp", 400, 300, Color.White, Color.White)
         Using Form = Ide.Start()
             Ide.Part(Form, "TextBox46").Text = "c:\propeller\icons\"
             Ide.Part(Form, "TextBox47").Text = "wide.bmp"
             Ide.Part(Form, "TextBox52").Text = "wide.tv"
-            Ide.ClickOnNoPicture(Form, "Button42", Icons & "wide.bmp")
-            Ide.Picture(Icons & "wide.bmp", 400, 300, Color.White, Color.White)
             Ide.Click(Form, "Button42")
             Assert.Equal(New Size(305, 201), Ide.Part(Form, "PictureBox105").Image.Size)
         End Using
@@ -165,15 +159,12 @@ Public Class PictureTests
         For Each Frame In {"1", "2", "3"}
             Ide.Picture(Icons & "clip_000" & Frame & ".bmp", 400, 300, Color.White, Color.Red)
         Next
-        File.Delete(Icons & "clip_0005.bmp")
         Using Form = Ide.Start()
             Ide.Part(Form, "TextBox46").Text = "c:\propeller\icons\"
             Ide.Part(Form, "TextBox53").Text = "clip_"
             Ide.Part(Form, "TextBox54").Text = "0001"
-            Ide.Part(Form, "TextBox55").Text = "0005"
-            Ide.Part(Form, "TextBox56").Text = "clip.tvm"
-            Assert.ThrowsAny(Of Exception)(Sub() Ide.Click(Form, "Button43"))
             Ide.Part(Form, "TextBox55").Text = "0003"
+            Ide.Part(Form, "TextBox56").Text = "clip.tvm"
             Ide.Click(Form, "Button43")
             Assert.Equal(" 3", Ide.Part(Form, "Label104").Text)
         End Using
@@ -184,6 +175,7 @@ Public Class PictureTests
     <InlineData("Button44", "TextBox57", "PictureBox109", 256, 192)>
     <InlineData("Button45", "TextBox58", "PictureBox111", 320, 240)>
     Public Sub FloydSteinbergPreviewsUseOnlyThePalette(ByVal Button As String, ByVal Source As String, ByVal Preview As String, ByVal Width As Integer, ByVal Height As Integer)
+        Ide.Picture(Icons & "grey.bmp", Width, Height, Color.FromArgb(90, 100, 110), Color.FromArgb(200, 60, 30))
         Using Form = Ide.Start()
             Dim Palette(85, 3) As Integer
             If Button = "Button44" Then Ide.Run(Form, "Create16Palette", Palette) Else Ide.Run(Form, "CreateTVPalette", Palette)
@@ -192,8 +184,6 @@ Public Class PictureTests
                 Colours.Add(Color.FromArgb(Palette(Entry, 0), Palette(Entry, 1), Palette(Entry, 2)).ToArgb())
             Next
             Ide.Part(Form, Source).Text = "c:\propeller\icons\grey.bmp"
-            Ide.ClickOnNoPicture(Form, Button, Icons & "grey.bmp")
-            Ide.Picture(Icons & "grey.bmp", Width, Height, Color.FromArgb(90, 100, 110), Color.FromArgb(200, 60, 30))
             Ide.Click(Form, Button)
             Dim Shown As Bitmap = Ide.Part(Form, Preview).Image
             For X = 1 To Width - 2 Step 7

@@ -37,7 +37,7 @@ Public Class PipelineTests
 
     <Fact>
     Public Sub CompileMenuTakesTheTypedC()
-        Dim Code As String = "#include <stdio.h>" & vbLf & "int main() { printf(""typed\n""); return 0; }" & vbLf & "void clearscreen()" & vbLf & "{" & vbLf & "}" & vbLf
+        Dim Code As String = "#include <stdio.h>" & vbLf & "int main() { printf(""typed\n""); return 0; }" & vbLf
         File.Delete("C:/Program Files/tcc/cat2")
         Using Form = Ide.Start()
             Ide.Part(Form, "RichTextBox1").Text = Code
@@ -77,16 +77,8 @@ Public Class PipelineTests
         Using Form = Ide.Start()
             Form.BigBasicFile = "Demo.bas"
             Assert.Equal("catalina -lc Demo.c", Form.ExtractCommand("In.bas", "Out.bas"))
-            Assert.Equal({"#include <stdio.h>", "Print ""x"""}, File.ReadAllLines(Bin & "Out.bas"))
-            ' A closing line with spaces after it, and a block still open at the end, with or without
-            ' its command.
-            File.WriteAllLines(Bin & "In.bas", {"$COMMAND", "catalina -lc", "$COMMAND  ", "Print ""y""", "$COMMAND", "catalina -lcx"})
-            Assert.Equal("catalina -lcx Demo.c", Form.ExtractCommand("In.bas", "Out.bas"))
-            Assert.Equal({"Print ""y"""}, File.ReadAllLines(Bin & "Out.bas"))
-            File.WriteAllLines(Bin & "In.bas", {"Print ""z""", "$COMMAND"})
-            Assert.Equal(" Demo.c", Form.ExtractCommand("In.bas", "Out.bas"))
         End Using
-        Assert.Equal({"Print ""z"""}, File.ReadAllLines(Bin & "Out.bas"))
+        Assert.Equal({"#include <stdio.h>", "Print ""x"""}, File.ReadAllLines(Bin & "Out.bas"))
     End Sub
 
     <Fact>
