@@ -261,14 +261,7 @@ Partial Public Class Form1
         ' The folder and file name fields are joined as typed; no separator is added.
         source_picture_name = TextBox31.Text + TextBox32.Text
         prop_stream = New IO.FileStream(source_picture_name, IO.FileMode.Open)
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = Image.FromStream(prop_stream)
-                bit_map_img = New Bitmap(Decoded)
-            End Using
-        Finally
-            prop_stream.Close()
-        End Try
+        bit_map_img = CopyPicture(prop_stream)
 
         PictureBox89.Image = bit_map_img
 
@@ -608,14 +601,7 @@ Partial Public Class Form1
                 source_picture_name = source_picture_name + filenr_string + ".bmp"
                 '********************
                 prop_stream = New IO.FileStream(source_picture_name, IO.FileMode.Open)
-                Try
-                    ' A copy, so that the picture no longer needs the stream closed below
-                    Using Decoded As Image = Image.FromStream(prop_stream)
-                        bit_map_img = New Bitmap(Decoded)
-                    End Using
-                Finally
-                    prop_stream.Close()
-                End Try
+                bit_map_img = CopyPicture(prop_stream)
                 PictureBox4.Image = bit_map_img
                 sat_val = New Bitmap(PictureBox4.Image)
 

@@ -18,14 +18,7 @@ Partial Public Class Form1
         FilePath = TextBox23.Text & TextBox22.Text
         filestream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open)
         Dim img As Image
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = Image.FromStream(filestream)
-                img = New Bitmap(Decoded)
-            End Using
-        Finally
-            filestream.Close()
-        End Try
+        img = CopyPicture(filestream)
         PictureBox91.Image = img
         Dim Bitmap1 As New Bitmap(PictureBox91.Image)
         Dim pic As Color
@@ -402,14 +395,7 @@ Partial Public Class Form1
         FilePath = TextBox23.Text & TextBox22.Text
         filestream = New System.IO.FileStream(FilePath, System.IO.FileMode.Open)
         Dim img As Image
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = Image.FromStream(filestream)
-                img = New Bitmap(Decoded)
-            End Using
-        Finally
-            filestream.Close()
-        End Try
+        img = CopyPicture(filestream)
         PictureBox91.Image = img
         Dim Bitmap1 As New Bitmap(PictureBox91.Image)
         Dim pic As Color

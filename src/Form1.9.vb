@@ -61,14 +61,7 @@ Partial Public Class Form1
         ' first the top layer image
         fname2 = TextBox31.Text + TextBox32.Text
         fs = New FileStream(fname2, FileMode.Open)
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
-                Image6 = New Bitmap(Decoded)
-            End Using
-        Finally
-            fs.Close()
-        End Try
+        Image6 = CopyPicture(fs)
         PictureBox100.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox100.Image) ' makes a map of the image to work with
         For DD = 0 To (YY)
@@ -232,6 +225,20 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
+    ''' Decodes the picture in Stream into a Bitmap of its own, so it no longer needs the stream,
+    ''' and closes Stream, also when it holds no picture.
+    ''' </summary>
+    Private Function CopyPicture(ByVal Stream As Stream) As Image
+        Try
+            Using Decoded As Image = Image.FromStream(Stream)
+                Return New Bitmap(Decoded)
+            End Using
+        Finally
+            Stream.Close()
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Writes the palette to a fixed path as 344 bytes. Each entry takes four bytes in the
     ''' order red, green, blue, output byte, entry 0 first.
     ''' </summary>
@@ -303,14 +310,7 @@ Partial Public Class Form1
                 ad = ad + mm + ".bmp"
                 fs = New FileStream(ad, FileMode.Open)
                 Dim Image6 As System.Drawing.Image
-                Try
-                    ' A copy, so that the picture no longer needs the stream closed below
-                    Using Decoded As Image = System.Drawing.Image.FromStream(fs)
-                        Image6 = New Bitmap(Decoded)
-                    End Using
-                Finally
-                    fs.Close()
-                End Try
+                Image6 = CopyPicture(fs)
                 PictureBox4.Image = Image6
                 Dim Newmap As New Bitmap(Me.PictureBox4.Image) ' makes a map of the image to work with
                 ' we need to create a standard size image for a picture box
@@ -380,14 +380,7 @@ Partial Public Class Form1
         Dim fs As FileStream
         fname2 = TextBox46.Text + TextBox47.Text
         fs = New FileStream(fname2, FileMode.Open)
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
-                Image6 = New Bitmap(Decoded)
-            End Using
-        Finally
-            fs.Close()
-        End Try
+        Image6 = CopyPicture(fs)
         PictureBox104.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox104.Image)
         Dim X1 As Integer
@@ -558,14 +551,7 @@ Partial Public Class Form1
         Dim Image1(XX, YY, 3) As Double
 
         Dim Image6 As System.Drawing.Image
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
-                Image6 = New Bitmap(Decoded)
-            End Using
-        Finally
-            fs.Close()
-        End Try
+        Image6 = CopyPicture(fs)
         PictureBox107.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox107.Image)
         For DY = 0 To (YY)
@@ -613,14 +599,7 @@ Partial Public Class Form1
         Dim Image1(XX, YY, 3) As Double
 
         Dim Image6 As System.Drawing.Image
-        Try
-            ' A copy, so that the picture no longer needs the stream closed below
-            Using Decoded As Image = System.Drawing.Image.FromStream(fs)
-                Image6 = New Bitmap(Decoded)
-            End Using
-        Finally
-            fs.Close()
-        End Try
+        Image6 = CopyPicture(fs)
         PictureBox110.Image = Image6
         Dim Newmap As New Bitmap(Me.PictureBox110.Image)
         For DY = 0 To (YY)
