@@ -344,7 +344,7 @@ Partial Public Class Form1
 
         For one = 0 To NumberOfLines - 1
             Temp_String = RichTextBox4.Lines(one)
-            StartString = Strings.InStr(Temp_String, """")
+            StartString = InStr(Temp_String, """")
             If Not (StartString = 0) Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
@@ -369,7 +369,7 @@ Partial Public Class Form1
 
             ' Any line containing $COMMENT toggles block mode. The opening line is coloured whole,
             ' while the closing line keeps only the green from the first keyword pass.
-            If Not (Strings.InStr(Temp_String, "$COMMENT") = 0) Then
+            If Not (InStr(Temp_String, "$COMMENT") = 0) Then
                 If Comment = False Then
                     Comment = True
                 Else
@@ -387,7 +387,7 @@ Partial Public Class Form1
 
             End If
 
-            Temp = Strings.InStr(Temp_String, "'")
+            Temp = InStr(Temp_String, "'")
             If Not (Temp = 0) Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
@@ -403,7 +403,7 @@ Partial Public Class Form1
             End If
 
 
-            Temp = Strings.InStr(Temp_String, "//")
+            Temp = InStr(Temp_String, "//")
             If Not (Temp = 0) Then
                 StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
                 StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
@@ -676,7 +676,7 @@ Partial Public Class Form1
             SaveFlag = True
             SaveFlag = Trim_Replace(Temp, SaveFlag)
             SaveFlag = MakeLCaseTBL(Temp, SaveFlag)
-            SaveFlag = Instr(Temp, SaveFlag)
+            SaveFlag = Instr_declare(Temp, SaveFlag)
             SaveFlag = Chr_declare(Temp, SaveFlag)
             SaveFlag = Mid_declare(Temp, SaveFlag)
             SaveFlag = Lpad_declare(Temp, SaveFlag)

@@ -54,7 +54,7 @@ Partial Public Class Form1
         Return SaveFlag
     End Function
 
-    Function Instr(ByVal Lineoftext As String, ByVal SaveFlag As Boolean)
+    Function Instr_declare(ByVal Lineoftext As String, ByVal SaveFlag As Boolean)
         ' The default arguments are rejected as C, so the prototype is rewritten without them. The
         ' match is exact, including spacing.
         If Lineoftext = "int     instr(char*,char*,int=0,int=0);" Then
@@ -282,11 +282,11 @@ Partial Public Class Form1
         FileOpen(1, "C:\Program Files\BCX\Bin\Cat3.c", OpenMode.Input)
         Do Until EOF(1)
             ReadStr1 = LineInput(1)
-            IsThere1 = Strings.InStr(ReadStr1, "strupr(")
+            IsThere1 = InStr(ReadStr1, "strupr(")
             If IsThere1 <> 0 Then
                 FoundIt = True
             End If
-            IsThere1 = Strings.InStr(ReadStr1, "strlwr(")
+            IsThere1 = InStr(ReadStr1, "strlwr(")
             If IsThere1 <> 0 Then
                 FoundIt = True
             End If
@@ -309,7 +309,7 @@ Partial Public Class Form1
         FileOpen(1, "C:\Program Files\BCX\Bin\Cat3.c", OpenMode.Input)
         Do Until EOF(1)
             ReadStr1 = LineInput(1)
-            IsThere1 = Strings.InStr(ReadStr1, "itoa(")
+            IsThere1 = InStr(ReadStr1, "itoa(")
             If IsThere1 <> 0 Then
                 FoundIt = True
             End If
