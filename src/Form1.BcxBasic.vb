@@ -164,10 +164,9 @@ Partial Public Class Form1
         Do While Not EOF(1)
             Temp = LineInput(1)
             If Temp = "//       User Subs and Functions" Then Got_Code = True
-            ' WM_SETREDRAW is &HB, so this compares the first 11 characters, the length of "
-            ' static   ". Mid from 12 keeps the rest under a two-space indent, e.g. "  static
-            ' int n;" becomes "  int n;".
-            If Strings.Left(Temp, WM_SETREDRAW) = "  static   " Then Temp = "  " + Mid(Temp, 12)
+            ' This compares the first 11 characters, the length of "  static   ". Mid from 12
+            ' keeps the rest under a two-space indent, e.g. "  static   int n;" becomes "  int n;".
+            If Strings.Left(Temp, 11) = "  static   " Then Temp = "  " + Mid(Temp, 12)
             PrintLine(2, Temp)
         Loop
         FileClose(1)
