@@ -57,25 +57,17 @@ Partial Public Class Form1
     Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
         Dim Blue As Byte
         Dim FileLen As Long
-        Dim StructLen As Long
         Dim Xres As Long
         Dim Yres As Long
         Dim Green As Byte
-        Dim ArrayLen As Integer
         Dim BPPoint As Long
-        Dim Planes As Long
         Dim Red As Byte
-        Dim Compression As Long
+        Dim BitsPerPixel As Long
         Dim Shift As Integer
 
-        Dim Img As Bitmap
         Dim Padding As Integer
-        Dim IrasLong As Long
-        Dim Iras2 As Long
+        Dim BytePos As Long
         Dim Pixel As Color
-        Dim LocRed As Byte
-        Dim PalPositionXBMP As Long
-        Dim PalPositionYBMP As Long
         Dim BMPFileToPass() As Byte
         Dim FilePath As String
         Dim filestream As System.IO.FileStream
@@ -88,24 +80,23 @@ Partial Public Class Form1
         filestream.Read(BMPFileToPass, 1, BMPFileToPass.Length - 1)
         filestream.Close()
 
-        StructLen = BMPFileToPass(3) + BMPFileToPass(4) * 256 + BMPFileToPass(5) * 65536 + BMPFileToPass(6) * 256 * 65536
+        FileLen = BMPFileToPass(3) + BMPFileToPass(4) * 256 + BMPFileToPass(5) * 65536 + BMPFileToPass(6) * 256 * 65536
         BPPoint = BMPFileToPass(11) + BMPFileToPass(12) * 256 + BMPFileToPass(13) * 65536 + BMPFileToPass(14) * 256 * 65536
-        ' File offset 18, which holds the width in a BMP info header. It is used below as the
-        ' image width.
-        Planes = BMPFileToPass(19) + BMPFileToPass(20) * 256 + BMPFileToPass(21) * 65536 + BMPFileToPass(22) * 256 * 65536
+        ' File offset 18, which holds the width in a BMP info header.
+        Xres = BMPFileToPass(19) + BMPFileToPass(20) * 256 + BMPFileToPass(21) * 65536 + BMPFileToPass(22) * 256 * 65536
         ' File offset 22, which holds the height in a BMP info header.
         Yres = BMPFileToPass(23) + BMPFileToPass(24) * 256 + BMPFileToPass(25) * 65536 + BMPFileToPass(26) * 256 * 65536
         ' Only two bytes, at file offsets 28 and 29.
-        Compression = BMPFileToPass(29) + BMPFileToPass(30) * 256
-        TextBox26.Text = Str(StructLen)
+        BitsPerPixel = BMPFileToPass(29) + BMPFileToPass(30) * 256
+        TextBox26.Text = Str(FileLen)
         TextBox27.Text = Str(BPPoint)
-        TextBox25.Text = Str(Planes)
+        TextBox25.Text = Str(Xres)
         TextBox28.Text = Str(Yres)
-        TextBox29.Text = Str(Compression)
+        TextBox29.Text = Str(BitsPerPixel)
 
         Dim ImageWidth As Integer
         Dim ImageHeight As Integer
-        ImageWidth = Planes
+        ImageWidth = Xres
         ImageHeight = Yres
         Dim BmpSc As New Bitmap(ImageWidth, ImageHeight)
         PictureBox92.Width = ImageWidth
@@ -113,27 +104,26 @@ Partial Public Class Form1
         ' The pixel data offset from the header, plus 1 for the shifted buffer. Each pixel is read
         ' as 3 bytes in blue, green, red order, so this expects 24 bits per pixel with no
         ' compression.
-        IrasLong = BPPoint + 1
-        Img = BmpSc
+        BytePos = BPPoint + 1
         ' BMP rows are stored bottom-up, so the first row in the file fills the last row of the
         ' bitmap.
         For f = ImageHeight - 1 To 0 Step -1
             Padding = 0
             For i = 0 To ImageWidth - 1
-                LocRed = BMPFileToPass(IrasLong + 2)
-                Green = BMPFileToPass(IrasLong + 1)
-                Blue = BMPFileToPass(IrasLong)
-                Pixel = Color.FromArgb(LocRed, Green, Blue)
-                Img.SetPixel(i, f, Pixel)
+                Red = BMPFileToPass(BytePos + 2)
+                Green = BMPFileToPass(BytePos + 1)
+                Blue = BMPFileToPass(BytePos)
+                Pixel = Color.FromArgb(Red, Green, Blue)
+                BmpSc.SetPixel(i, f, Pixel)
                 Padding = Padding + 3
-                IrasLong = IrasLong + 3
+                BytePos = BytePos + 3
             Next i
             ' Each row is padded to a multiple of 4 bytes. For example, a width of 127 gives 381
             ' bytes, 381 Mod 4 = 1, so 3 padding bytes are skipped.
             Shift = Padding Mod 4
-            If Not Shift = 0 Then IrasLong = IrasLong + (4 - Shift)
+            If Not Shift = 0 Then BytePos = BytePos + (4 - Shift)
         Next f
-        PictureBox92.Image = Img
+        PictureBox92.Image = BmpSc
 
 
     End Sub
