@@ -114,7 +114,6 @@ Partial Public Class Form1
     Public Sub BubbleSortMemset(ByVal Source As String, ByVal Destination As String)
         Dim Dirty As Boolean
         Dim i As Integer
-        Dim Limit As Integer
         Dim Temp As String
         ' Holds at most 30001 lines; a longer file throws on the next store.
         Dim Memset(30000) As String
@@ -182,9 +181,6 @@ Partial Public Class Form1
 
         Dim Commands As New List(Of String)()
         Dim Commands2 As New List(Of String)()
-        Dim Found As New List(Of String)()
-        Dim Values As New List(Of String)()
-        Dim RegularColor As Color = Nothing
         Dim Temp_String As String
         Dim NumberOfLines As Integer
         Dim i As Integer
@@ -196,9 +192,6 @@ Partial Public Class Form1
         Dim x As Object
         Dim StartString As Integer
         Dim Comment As Boolean = False
-        Dim ii As Integer
-        Dim Open As Integer
-        Dim Close As Integer
         Dim WithinCCode As Boolean
         Dim Selection_Start As Integer
         Dim Selection_End As Integer
@@ -308,7 +301,6 @@ Partial Public Class Form1
 
 
         NumberOfLines = RichTextBox4.Lines.Length
-        RegularColor = Color.Black
 
         For Each item In Commands
             Temp = 0
@@ -596,7 +588,6 @@ Partial Public Class Form1
 
     Public Function ExtractCommand(ByVal Source As String, ByVal Destination As String)
         Dim Temp As String
-        Dim Temp2 As String
         Dim Return_this As String = ""
 
         FileOpen(1, "C:\Program Files\BCX\Bin\" + Source, OpenMode.Input)

@@ -46,12 +46,9 @@ Partial Public Class Form1
         Dim XX As Integer = 127
         Dim YY As Integer = 95
 
-        Dim I As Double
-        Dim C As Integer
         Dim fname As String
         Dim Image1(XX, YY, 3) As Double
         Dim fs As FileStream
-        Dim HH As Double
         Dim P As Color
         ' Holds 12289 bytes; only the first 12288, one per pixel, are written.
         Dim TV(12288) As Byte
@@ -278,13 +275,10 @@ Partial Public Class Form1
         Dim XX As Integer = 127
         Dim YY As Integer = 95
 
-        Dim I As Double
-        Dim C As Integer
         Dim fname As String
         Dim Image1(XX, YY, 3) As Double
         Dim fs As FileStream
         Dim fsout As FileStream
-        Dim HH As Double
         Dim P As Color
         Dim TV(12288) As Byte
         Dim FT As Integer
@@ -541,12 +535,6 @@ Partial Public Class Form1
         Dim fname2 As String
         fname2 = TextBox57.Text
         Dim fs As New FileStream(fname2, FileMode.Open)
-        Dim I As Double
-        Dim C As Integer
-        Dim X1 As Integer
-        Dim Y1 As Integer
-        Dim WX As Integer
-        Dim WY As Integer
         Dim P As Color
         Dim Image1(XX, YY, 3) As Double
 
@@ -589,12 +577,6 @@ Partial Public Class Form1
         Dim fname2 As String
         fname2 = TextBox58.Text
         Dim fs As New FileStream(fname2, FileMode.Open)
-        Dim I As Double
-        Dim C As Integer
-        Dim X1 As Integer
-        Dim Y1 As Integer
-        Dim WX As Integer
-        Dim WY As Integer
         Dim P As Color
         Dim Image1(XX, YY, 3) As Double
 

@@ -11,7 +11,6 @@ Partial Public Class Form1
         Dim SizeX As Integer = 127
         Dim SizeY As Integer = 95
         Dim PROPtv(SizeX, SizeY, 3) As Byte
-        Dim ImageWidth As Integer
         Dim BWPalette(20000) As Byte
         Dim FilePath As String
         Dim filestream As System.IO.FileStream
@@ -378,7 +377,6 @@ Partial Public Class Form1
         Dim SizeX As Integer = 127
         Dim SizeY As Integer = 95
         Dim PROPtv(SizeX, SizeY, 3) As Byte
-        Dim ImageWidth As Integer
         Dim BWPalette(20000) As Byte
         Dim FilePath As String
         Dim filestream As System.IO.FileStream
@@ -518,9 +516,6 @@ Partial Public Class Form1
     ''' least SizeX and SizeY, because neighbours at x+1 and y+1 are written.
     ''' </summary>
     Private Sub FloydSteinberg(ByVal Palette(,) As Integer, ByVal SizePalette As Integer, ByVal FSPixelarray(,,) As Double, ByVal SizeX As Integer, ByVal SizeY As Integer)
-        Dim Red As Integer
-        Dim Blue As Integer
-        Dim Green As Integer
         Dim NV As Integer
         Dim RedError As Double
         Dim BlueError As Double

@@ -1,8 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private a As Integer
-
     ''' <summary>
     ''' Each replacer reads from file 1 and writes to file 2. It returns False once it has written
     ''' its own text for this line, and otherwise returns SaveFlag unchanged.
