@@ -231,31 +231,31 @@ Partial Public Class Form1
 
     End Sub
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        Dim x_acht, y_acht, x, y, c As Integer
-        Dim r_max, g_max, b_max As Double
-        Dim Br, bloodpixel, Hu, Sa As Double
+        Dim x_last, y_last, x, y, c As Integer
+        Dim r_val, g_val, b_val As Double
+        Dim Br, hue_step, Hu, Sa As Double
         Dim page_name As String
         Dim prop_stream As System.IO.FileStream
         Dim data_nr As Integer
         Dim source_picture_name As String
         Dim bit_map_img As System.Drawing.Image
-        Dim sat_val As System.Drawing.Bitmap
-        Dim pax As System.Drawing.Color
-        Dim home_ar() As Byte
+        Dim work_map As System.Drawing.Bitmap
+        Dim pixel As System.Drawing.Color
+        Dim out_ar() As Byte
         Dim prop_stream_2 As System.IO.FileStream
         Dim col_ar(,,) As Double
-        Dim bloodpixel_col As System.Drawing.Color
+        Dim map_col As System.Drawing.Color
 
 
         ' These are last indices, not sizes: 128 columns by 96 rows.
-        x_acht = 127
-        y_acht = 95
+        x_last = 127
+        y_last = 95
 
         ' Layers per pixel: 0 to 2 RGB, 3 to 5 raw hue, saturation and lightness, 6 to 8 the
         ' rounded values, 9 the output code.
-        ReDim col_ar(0 To x_acht, 0 To y_acht, 0 To 9) 'Farbraum für aktuelles bild
+        ReDim col_ar(0 To x_last, 0 To y_last, 0 To 9) 'Farbraum für aktuelles bild
         ' Only the first 128 * 96 = 12288 entries are filled and written.
-        ReDim home_ar(0 To 20000)
+        ReDim out_ar(0 To 20000)
 
 
         ' The folder and file name fields are joined as typed; no separator is added.
@@ -268,37 +268,37 @@ Partial Public Class Form1
         ' SetPixel below changes this copy, not the image in PictureBox89. The source needs at
         ' least 128×96 pixels or GetPixel throws; larger pictures are cut to the top-left corner,
         ' not scaled.
-        sat_val = New Bitmap(PictureBox89.Image)
+        work_map = New Bitmap(PictureBox89.Image)
 
-        For y = 0 To y_acht Step 1
-            For x = 0 To x_acht Step 1
+        For y = 0 To y_last Step 1
+            For x = 0 To x_last Step 1
 
-                bloodpixel_col = sat_val.GetPixel(x, y)
+                map_col = work_map.GetPixel(x, y)
 
-                col_ar(x, y, 0) = bloodpixel_col.R
-                col_ar(x, y, 1) = bloodpixel_col.G
-                col_ar(x, y, 2) = bloodpixel_col.B
+                col_ar(x, y, 0) = map_col.R
+                col_ar(x, y, 1) = map_col.G
+                col_ar(x, y, 2) = map_col.B
 
             Next
         Next
 
 
-        For y = 0 To y_acht Step 1
-            For x = 0 To x_acht Step 1
+        For y = 0 To y_last Step 1
+            For x = 0 To x_last Step 1
 
 
-                r_max = col_ar(x, y, 0) 'zugriff auf RBG Wert Rot des aktuellen Pixels vom Mischungs-Hintergrundbild
-                g_max = col_ar(x, y, 1) 'zugriff auf RBG Wert Gruen des aktuellen Pixels vom Mischungs-Hintergrundbild
-                b_max = col_ar(x, y, 2) 'zugriff auf RBG Wert Blau des aktuellen Pixels vom Mischungs-Hintergrundbild
+                r_val = col_ar(x, y, 0) 'zugriff auf RBG Wert Rot des aktuellen Pixels vom Mischungs-Hintergrundbild
+                g_val = col_ar(x, y, 1) 'zugriff auf RBG Wert Gruen des aktuellen Pixels vom Mischungs-Hintergrundbild
+                b_val = col_ar(x, y, 2) 'zugriff auf RBG Wert Blau des aktuellen Pixels vom Mischungs-Hintergrundbild
 
-                pax = System.Drawing.Color.FromArgb(255, r_max, g_max, b_max)
+                pixel = System.Drawing.Color.FromArgb(255, r_val, g_val, b_val)
 
                 ' GetHue gives degrees (0 for greys); GetSaturation and GetBrightness are HSL
                 ' values from 0 to 1, the same model HSL_to_RGB takes.
-                Hu = pax.GetHue
+                Hu = pixel.GetHue
 
-                Sa = pax.GetSaturation
-                Br = pax.GetBrightness
+                Sa = pixel.GetSaturation
+                Br = pixel.GetBrightness
 
                 col_ar(x, y, 3) = Hu
                 col_ar(x, y, 4) = Sa
@@ -343,21 +343,21 @@ Partial Public Class Form1
                 col_ar(x, y, 7) = Sa
                 col_ar(x, y, 8) = Br
 
-                bloodpixel_col = HSL_to_RGB(Hu, Sa, Br)
-                sat_val.SetPixel(x, y, bloodpixel_col)
+                map_col = HSL_to_RGB(Hu, Sa, Br)
+                work_map.SetPixel(x, y, map_col)
 
             Next
         Next
 
 
-        PictureBox90.Image = sat_val
+        PictureBox90.Image = work_map
 
         c = 0 'Pointer für Ausgabe-Array
 
         ' Row-major order: byte index is y * 128 + x, so pixel (5, 2) lands at 261.
-        For y = 0 To y_acht Step 1   'Arbeitet Array in der richtigen Reihenfolge
+        For y = 0 To y_last Step 1   'Arbeitet Array in der richtigen Reihenfolge
 
-            For x = 0 To x_acht Step 1
+            For x = 0 To x_last Step 1
 
                 Hu = col_ar(x, y, 6)
                 Sa = col_ar(x, y, 7)
@@ -371,43 +371,43 @@ Partial Public Class Form1
 
                 Else
 
-                    bloodpixel = Hu * 16
+                    hue_step = Hu * 16
 
-                    ' bloodpixel is always a whole number from 0 to 16, and neighbouring ranges
+                    ' hue_step is always a whole number from 0 to 16, and neighbouring ranges
                     ' share endpoints, so the first matching branch wins. 11 and 12 both give 0,
                     ' 15 and 16 both give 12, 0 gives 11, and the data_nr = 15 branch is never
                     ' reached.
-                    If bloodpixel >= 11 And bloodpixel <= 12 Then
+                    If hue_step >= 11 And hue_step <= 12 Then
                         data_nr = 0
-                    ElseIf bloodpixel >= 10 And bloodpixel <= 11 Then
+                    ElseIf hue_step >= 10 And hue_step <= 11 Then
                         data_nr = 1
-                    ElseIf bloodpixel >= 9 And bloodpixel <= 10 Then
+                    ElseIf hue_step >= 9 And hue_step <= 10 Then
                         data_nr = 2
-                    ElseIf bloodpixel >= 8 And bloodpixel <= 9 Then
+                    ElseIf hue_step >= 8 And hue_step <= 9 Then
                         data_nr = 3
-                    ElseIf bloodpixel >= 7 And bloodpixel <= 8 Then
+                    ElseIf hue_step >= 7 And hue_step <= 8 Then
                         data_nr = 4
-                    ElseIf bloodpixel >= 6 And bloodpixel <= 7 Then
+                    ElseIf hue_step >= 6 And hue_step <= 7 Then
                         data_nr = 5
-                    ElseIf bloodpixel >= 5 And bloodpixel <= 6 Then
+                    ElseIf hue_step >= 5 And hue_step <= 6 Then
                         data_nr = 6
-                    ElseIf bloodpixel >= 4 And bloodpixel <= 5 Then
+                    ElseIf hue_step >= 4 And hue_step <= 5 Then
                         data_nr = 7
-                    ElseIf bloodpixel >= 3 And bloodpixel <= 4 Then
+                    ElseIf hue_step >= 3 And hue_step <= 4 Then
                         data_nr = 8
-                    ElseIf bloodpixel >= 2 And bloodpixel <= 3 Then
+                    ElseIf hue_step >= 2 And hue_step <= 3 Then
                         data_nr = 9
-                    ElseIf bloodpixel >= 1 And bloodpixel <= 2 Then
+                    ElseIf hue_step >= 1 And hue_step <= 2 Then
                         data_nr = 10
-                    ElseIf bloodpixel >= 0 And bloodpixel <= 1 Then
+                    ElseIf hue_step >= 0 And hue_step <= 1 Then
                         data_nr = 11
-                    ElseIf bloodpixel >= 15 And bloodpixel <= 16 Then
+                    ElseIf hue_step >= 15 And hue_step <= 16 Then
                         data_nr = 12
-                    ElseIf bloodpixel >= 14 And bloodpixel <= 15 Then
+                    ElseIf hue_step >= 14 And hue_step <= 15 Then
                         data_nr = 13
-                    ElseIf bloodpixel >= 13 And bloodpixel <= 14 Then
+                    ElseIf hue_step >= 13 And hue_step <= 14 Then
                         data_nr = 14
-                    ElseIf bloodpixel >= 12 And bloodpixel <= 13 Then
+                    ElseIf hue_step >= 12 And hue_step <= 13 Then
                         data_nr = 15
                     End If
 
@@ -428,7 +428,7 @@ Partial Public Class Form1
                     col_ar(x, y, 9) = (data_nr * 16) + Br + 10
                 End If
 
-                home_ar(c) = col_ar(x, y, 9)
+                out_ar(c) = col_ar(x, y, 9)
                 c = c + 1
 
 
@@ -439,7 +439,7 @@ Partial Public Class Form1
 
         prop_stream_2 = New IO.FileStream(page_name, IO.FileMode.Create, IO.FileAccess.Write)
 
-        prop_stream_2.Write(home_ar, 0, 128 * 96)
+        prop_stream_2.Write(out_ar, 0, 128 * 96)
 
         prop_stream_2.Close()
 
@@ -452,17 +452,17 @@ Partial Public Class Form1
     ''' </summary>
     Private Function RGB_to_PropTV(ByVal R As Byte, ByVal G As Byte, ByVal B As Byte) As Object
         Dim org_hu, org_sa, org_br As Double
-        Dim Br, bloodpixel, Hu, Sa As Double
+        Dim Br, hue_step, Hu, Sa As Double
         Dim data_nr As Integer
-        Dim pax As System.Drawing.Color
+        Dim pixel As System.Drawing.Color
         Dim result As Byte
 
-        pax = System.Drawing.Color.FromArgb(255, CInt(R), CInt(G), CInt(B))
+        pixel = System.Drawing.Color.FromArgb(255, CInt(R), CInt(G), CInt(B))
 
-        org_hu = pax.GetHue
+        org_hu = pixel.GetHue
 
-        org_sa = pax.GetSaturation
-        org_br = pax.GetBrightness
+        org_sa = pixel.GetSaturation
+        org_br = pixel.GetBrightness
 
         Hu = org_hu
         Sa = org_sa
@@ -503,39 +503,39 @@ Partial Public Class Form1
 
         Else
 
-            bloodpixel = Hu * 16
+            hue_step = Hu * 16
 
-            If bloodpixel >= 11 And bloodpixel <= 12 Then
+            If hue_step >= 11 And hue_step <= 12 Then
                 data_nr = 0
-            ElseIf bloodpixel >= 10 And bloodpixel <= 11 Then
+            ElseIf hue_step >= 10 And hue_step <= 11 Then
                 data_nr = 1
-            ElseIf bloodpixel >= 9 And bloodpixel <= 10 Then
+            ElseIf hue_step >= 9 And hue_step <= 10 Then
                 data_nr = 2
-            ElseIf bloodpixel >= 8 And bloodpixel <= 9 Then
+            ElseIf hue_step >= 8 And hue_step <= 9 Then
                 data_nr = 3
-            ElseIf bloodpixel >= 7 And bloodpixel <= 8 Then
+            ElseIf hue_step >= 7 And hue_step <= 8 Then
                 data_nr = 4
-            ElseIf bloodpixel >= 6 And bloodpixel <= 7 Then
+            ElseIf hue_step >= 6 And hue_step <= 7 Then
                 data_nr = 5
-            ElseIf bloodpixel >= 5 And bloodpixel <= 6 Then
+            ElseIf hue_step >= 5 And hue_step <= 6 Then
                 data_nr = 6
-            ElseIf bloodpixel >= 4 And bloodpixel <= 5 Then
+            ElseIf hue_step >= 4 And hue_step <= 5 Then
                 data_nr = 7
-            ElseIf bloodpixel >= 3 And bloodpixel <= 4 Then
+            ElseIf hue_step >= 3 And hue_step <= 4 Then
                 data_nr = 8
-            ElseIf bloodpixel >= 2 And bloodpixel <= 3 Then
+            ElseIf hue_step >= 2 And hue_step <= 3 Then
                 data_nr = 9
-            ElseIf bloodpixel >= 1 And bloodpixel <= 2 Then
+            ElseIf hue_step >= 1 And hue_step <= 2 Then
                 data_nr = 10
-            ElseIf bloodpixel >= 0 And bloodpixel <= 1 Then
+            ElseIf hue_step >= 0 And hue_step <= 1 Then
                 data_nr = 11
-            ElseIf bloodpixel >= 15 And bloodpixel <= 16 Then
+            ElseIf hue_step >= 15 And hue_step <= 16 Then
                 data_nr = 12
-            ElseIf bloodpixel >= 14 And bloodpixel <= 15 Then
+            ElseIf hue_step >= 14 And hue_step <= 15 Then
                 data_nr = 13
-            ElseIf bloodpixel >= 13 And bloodpixel <= 14 Then
+            ElseIf hue_step >= 13 And hue_step <= 14 Then
                 data_nr = 14
-            ElseIf bloodpixel >= 12 And bloodpixel <= 13 Then
+            ElseIf hue_step >= 12 And hue_step <= 13 Then
                 data_nr = 15
             End If
 
@@ -556,14 +556,14 @@ Partial Public Class Form1
 
     End Function
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Dim x_acht, y_acht, x, y, c As Integer
+        Dim x_last, y_last, x, y, c As Integer
         Dim page_name As String
         Dim prop_stream As System.IO.FileStream
         Dim source_picture_name As String
         Dim bit_map_img As System.Drawing.Image
-        Dim sat_val As System.Drawing.Bitmap
-        Dim pax As System.Drawing.Color
-        Dim home_ar() As Byte
+        Dim work_map As System.Drawing.Bitmap
+        Dim pixel As System.Drawing.Color
+        Dim out_ar() As Byte
         Dim file_start As Integer
         Dim file_end As Integer
         Dim filenr_string As String
@@ -573,11 +573,11 @@ Partial Public Class Form1
         Dim col_ar(,,) As Byte
 
 
-        x_acht = 127
-        y_acht = 95
+        x_last = 127
+        y_last = 95
 
-        ReDim col_ar(0 To x_acht, 0 To y_acht, 0 To 3) 'Farbraum für aktuelles bild
-        ReDim home_ar(0 To 20000)
+        ReDim col_ar(0 To x_last, 0 To y_last, 0 To 3) 'Farbraum für aktuelles bild
+        ReDim out_ar(0 To 20000)
 
 
         page_name = TextBox10.Text + TextBox20.Text
@@ -603,34 +603,34 @@ Partial Public Class Form1
                 prop_stream = New IO.FileStream(source_picture_name, IO.FileMode.Open)
                 bit_map_img = CopyPicture(prop_stream)
                 PictureBox4.Image = bit_map_img
-                sat_val = New Bitmap(PictureBox4.Image)
+                work_map = New Bitmap(PictureBox4.Image)
 
-                img_2 = New Bitmap(x_acht + 1, y_acht + 1)
+                img_2 = New Bitmap(x_last + 1, y_last + 1)
 
                 g_1 = Graphics.FromImage(img_2)
 
                 ' Drawing into 129×97 scales the whole source so its last column and row fall just
                 ' past the 128×96 bitmap and are clipped.
-                g_1.DrawImage(sat_val, 0, 0, img_2.Width + 1, img_2.Height + 1)
+                g_1.DrawImage(work_map, 0, 0, img_2.Width + 1, img_2.Height + 1)
 
                 PictureBox7.Image = img_2
 
                 g_1.Dispose()
-                sat_val.Dispose()
+                work_map.Dispose()
 
 
                 img_1 = New Bitmap(PictureBox7.Image)
 
                 '****************************
 
-                For y = 0 To y_acht Step 1
-                    For x = 0 To x_acht Step 1
+                For y = 0 To y_last Step 1
+                    For x = 0 To x_last Step 1
 
-                        pax = img_1.GetPixel(x, y)
+                        pixel = img_1.GetPixel(x, y)
 
-                        col_ar(x, y, 0) = pax.R
-                        col_ar(x, y, 1) = pax.G
-                        col_ar(x, y, 2) = pax.B
+                        col_ar(x, y, 0) = pixel.R
+                        col_ar(x, y, 1) = pixel.G
+                        col_ar(x, y, 2) = pixel.B
                         col_ar(x, y, 3) = 27
 
                     Next
@@ -638,8 +638,8 @@ Partial Public Class Form1
                 img_1.Dispose()
 
 
-                For y = 0 To y_acht Step 1
-                    For x = 0 To x_acht Step 1
+                For y = 0 To y_last Step 1
+                    For x = 0 To x_last Step 1
 
                         For byte_offset = 0 To 2 Step 1
 
@@ -652,10 +652,10 @@ Partial Public Class Form1
 
                 c = 0
 
-                For y = 0 To y_acht Step 1
-                    For x = 0 To x_acht Step 1
+                For y = 0 To y_last Step 1
+                    For x = 0 To x_last Step 1
 
-                        home_ar(c) = col_ar(x, y, 3)
+                        out_ar(c) = col_ar(x, y, 3)
                         c = c + 1
 
                     Next
@@ -666,7 +666,7 @@ Partial Public Class Form1
 
                 ' Every frame adds exactly 12288 bytes, so frame n starts at byte (n - file_start) *
                 ' 12288 of the one output file, which FileMode.Create empties first.
-                prop_stream_2.Write(home_ar, 0, 128 * 96)
+                prop_stream_2.Write(out_ar, 0, 128 * 96)
 
             Next
 
