@@ -22,7 +22,7 @@ Partial Public Class Form1
         Dim Temp2 As String
         Dim i As Integer
         Dim a As Integer
-        Dim xx As String
+        Dim HexDigits As String
         Dim LastBit As Integer
         Dim Nibble As String
         Dim HexDigit As String
@@ -58,7 +58,7 @@ Partial Public Class Form1
                 ' high bits. For example, 0b1_0100 gives "10100", which becomes 0x00000014.
                 Temp2 = "00000000000000000000000000000000" + Temp2
                 Temp2 = Strings.Right(Temp2, 32)
-                xx = ""
+                HexDigits = ""
                 ' a runs over 1, 5, …, 29, giving eight nibbles and eight hex digits.
                 For a = 1 To 29 Step 4
                     Nibble = Mid(Temp2, a, 4)
@@ -95,11 +95,11 @@ Partial Public Class Form1
                     ElseIf Nibble = "1111" Then
                         HexDigit = "F"
                     End If
-                    xx = xx + HexDigit
+                    HexDigits = HexDigits + HexDigit
                 Next
                 ' Replaces the text from the "0" of "0b" through the last binary digit, keeping
                 ' whatever follows.
-                Temp = Strings.Left(Temp, i - 1) + "0x" + xx + Mid(Temp, LastBit + 1)
+                Temp = Strings.Left(Temp, i - 1) + "0x" + HexDigits + Mid(Temp, LastBit + 1)
             End If
 
             PrintLine(2, Temp)
@@ -188,13 +188,13 @@ Partial Public Class Form1
         Dim Temp As Integer
         Dim StartCommentPoint As Integer
         Dim StartCommentPoint2 As Integer
-        Dim one As Integer
+        Dim LineIndex As Integer
         Dim x As Object
         Dim StartString As Integer
         Dim Comment As Boolean = False
         Dim WithinCCode As Boolean
         Dim Selection_Start As Integer
-        Dim Selection_End As Integer
+        Dim CCode_Start As Integer
 
 
         Commands.Add("$COMMENT")
@@ -329,16 +329,16 @@ Partial Public Class Form1
         Application.DoEvents()
 
         ' With wrapping off, each entry of Lines is one display line, so
-        ' GetFirstCharIndexFromLine(one) points at the start of Lines(one).
+        ' GetFirstCharIndexFromLine(LineIndex) points at the start of Lines(LineIndex).
         RichTextBox4.WordWrap = False
         Comment = False
 
-        For one = 0 To NumberOfLines - 1
-            Temp_String = RichTextBox4.Lines(one)
+        For LineIndex = 0 To NumberOfLines - 1
+            Temp_String = RichTextBox4.Lines(LineIndex)
             StartString = InStr(Temp_String, """")
             If Not (StartString = 0) Then
-                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
-                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
+                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(LineIndex)
+                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(LineIndex + 1)
                 Running = False
                 For i = 1 To Len(Temp_String)
                     If Mid(Temp_String, i, 1) = """" Then
@@ -369,8 +369,8 @@ Partial Public Class Form1
             End If
 
             If Comment = True Then
-                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
-                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
+                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(LineIndex)
+                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(LineIndex + 1)
                 ' The last line has no next line (-1), so its block comment runs to the end.
                 If StartCommentPoint2 = -1 Then StartCommentPoint2 = RichTextBox4.TextLength
                 RichTextBox4.Select(StartCommentPoint, StartCommentPoint2 - StartCommentPoint)
@@ -380,8 +380,8 @@ Partial Public Class Form1
 
             Temp = InStr(Temp_String, "'")
             If Not (Temp = 0) Then
-                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
-                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
+                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(LineIndex)
+                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(LineIndex + 1)
                 ' On the last line the next-line index is -1, so a comment there is left in its
                 ' earlier colour.
                 If Not (StartCommentPoint2 = -1) Then
@@ -396,8 +396,8 @@ Partial Public Class Form1
 
             Temp = InStr(Temp_String, "//")
             If Not (Temp = 0) Then
-                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(one)
-                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(one + 1)
+                StartCommentPoint = RichTextBox4.GetFirstCharIndexFromLine(LineIndex)
+                StartCommentPoint2 = RichTextBox4.GetFirstCharIndexFromLine(LineIndex + 1)
                 If Not (StartCommentPoint2 = -1) Then
                     RichTextBox4.Select(StartCommentPoint + Temp - 1, StartCommentPoint2 - StartCommentPoint - Temp)
                     RichTextBox4.SelectionColor = Color.Green
@@ -408,7 +408,7 @@ Partial Public Class Form1
         Next
 
         WithinCCode = False
-        Selection_End = 0
+        CCode_Start = 0
         Temp = 0
         ' $CCODE markers pair up in order. Each pair is greyed from the opening marker to the end
         ' of the closing one; the + 6 is the marker's length. An unpaired last marker colours
@@ -417,11 +417,11 @@ Partial Public Class Form1
             Temp = RichTextBox4.Text.ToUpper.IndexOf("$CCODE", Temp)
             If WithinCCode = False Then
                 WithinCCode = True
-                Selection_End = Temp
+                CCode_Start = Temp
 
             Else
                 WithinCCode = False
-                RichTextBox4.Select(Selection_End, Temp - Selection_End + 6)
+                RichTextBox4.Select(CCode_Start, Temp - CCode_Start + 6)
                 RichTextBox4.SelectionColor = Color.DarkGray
             End If
             Temp = Temp + 1

@@ -483,7 +483,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button43.Click
         ' converts all the images in the list into playable TV files
-        Dim Z(24576) As Byte
+        Dim FrameBytes(24576) As Byte
         Dim filename As String
         Dim FS As FileStream
         filename = TextBox46.Text + TextBox56.Text
@@ -509,9 +509,9 @@ Partial Public Class Form1
                 Create256TV()
                 Dim NFS As FileStream
                 NFS = New FileStream(filename2, FileMode.Open, FileAccess.Read)
-                NFS.Read(Z, 0, 24576)
+                NFS.Read(FrameBytes, 0, 24576)
                 NFS.Close()
-                FS.Write(Z, 0, 24576)
+                FS.Write(FrameBytes, 0, 24576)
                 Application.DoEvents()
                 Label104.Text = Str(c)
             Next c
@@ -526,8 +526,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         ' this operation dithers an image to the 16 colour palette
-        Dim PIC(15, 3) As Integer
-        Create16Palette(PIC)
+        Dim Palette16(15, 3) As Integer
+        Create16Palette(Palette16)
 
         Dim XX As Integer = 255
         Dim YY As Integer = 191
@@ -552,7 +552,7 @@ Partial Public Class Form1
             Next DX
         Next DY
         ' 15 is the last index of the 16-entry palette.
-        FloydSteinberg(PIC, 15, Image1, XX, YY)
+        FloydSteinberg(Palette16, 15, Image1, XX, YY)
         For DY = 0 To (YY)
             For DX = 0 To (XX)
                 P = Color.FromArgb(255, CInt(Image1(DX, DY, 0)), CInt(Image1(DX, DY, 1)), CInt(Image1(DX, DY, 2)))
@@ -568,8 +568,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
         ' this operation dithers an image to the TV palette
-        Dim PIC(85, 3) As Integer
-        CreateTVPalette(PIC)
+        Dim TVPalette(85, 3) As Integer
+        CreateTVPalette(TVPalette)
 
         Dim XX As Integer = 319
         Dim YY As Integer = 239
@@ -593,7 +593,7 @@ Partial Public Class Form1
                 Image1(DX, DY, 2) = CInt(P.B)
             Next DX
         Next DY
-        FloydSteinberg(PIC, 85, Image1, XX, YY)
+        FloydSteinberg(TVPalette, 85, Image1, XX, YY)
         For DY = 0 To (YY)
             For DX = 0 To (XX)
                 P = Color.FromArgb(255, CInt(Image1(DX, DY, 0)), CInt(Image1(DX, DY, 1)), CInt(Image1(DX, DY, 2)))

@@ -11,7 +11,7 @@ Partial Public Class Form1
         Dim SizeX As Integer = 127
         Dim SizeY As Integer = 95
         Dim PROPtv(SizeX, SizeY, 3) As Byte
-        Dim BWPalette(20000) As Byte
+        Dim TVCodes(20000) As Byte
         Dim FilePath As String
         Dim filestream As System.IO.FileStream
         FilePath = TextBox23.Text & TextBox22.Text
@@ -41,7 +41,7 @@ Partial Public Class Form1
         Dim k As Integer = 0
         For f = 0 To SizeY
             For i = 0 To SizeX
-                BWPalette(k) = PROPtv(i, f, 3)
+                TVCodes(k) = PROPtv(i, f, 3)
                 k = k + 1
             Next i
         Next f
@@ -50,7 +50,7 @@ Partial Public Class Form1
         stream = New System.IO.FileStream(FilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write)
         ' 4096 + 8192 = 12288 = 128 * 96: one code byte per pixel, in row order with x changing
         ' fastest.
-        stream.Write(BWPalette, 0, 4096 + 8192)
+        stream.Write(TVCodes, 0, 4096 + 8192)
         stream.Close()
     End Sub
     Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
@@ -270,8 +270,8 @@ Partial Public Class Form1
         Dim Saturation As Long
         Dim RSum As Long
         Dim PROPByte As Byte
-        Dim Hue1 As Integer
-        Dim Sum As Integer
+        Dim HueSector As Integer
+        Dim LightBand As Integer
         ' Fixed-point working: channels are scaled by 256, so 255 becomes 65280. Saturation and
         ' one full turn of hue are both scaled to 65536. Division with "/" is done in floating
         ' point and rounded when stored in a Long.
@@ -335,37 +335,38 @@ Partial Public Class Form1
                 ' Each sector is 4096 wide, one sixteenth of a turn. The index falls as the hue
                 ' rises and wraps from 11 back to 12 at 0, so the ranges must cover all of 0 to
                 ' 65536 with no gaps.
-                Case 45057 To 49152 : Hue1 = 0
-                Case 40961 To 45056 : Hue1 = 1
-                Case 36865 To 40960 : Hue1 = 2
-                Case 32769 To 36864 : Hue1 = 3
-                Case 28673 To 32768 : Hue1 = 4
-                Case 24577 To 28672 : Hue1 = 5
-                Case 20481 To 24576 : Hue1 = 6
-                Case 16385 To 20480 : Hue1 = 7
-                Case 12289 To 16384 : Hue1 = 8
-                Case 8193 To 12288 : Hue1 = 9
-                Case 4097 To 8192 : Hue1 = 10
-                Case 0 To 4096 : Hue1 = 11
-                Case 61441 To 65536 : Hue1 = 12
-                Case 57345 To 61440 : Hue1 = 13
-                Case 53249 To 57344 : Hue1 = 14
-                Case 49153 To 53248 : Hue1 = 15
+                Case 45057 To 49152 : HueSector = 0
+                Case 40961 To 45056 : HueSector = 1
+                Case 36865 To 40960 : HueSector = 2
+                Case 32769 To 36864 : HueSector = 3
+                Case 28673 To 32768 : HueSector = 4
+                Case 24577 To 28672 : HueSector = 5
+                Case 20481 To 24576 : HueSector = 6
+                Case 16385 To 20480 : HueSector = 7
+                Case 12289 To 16384 : HueSector = 8
+                Case 8193 To 12288 : HueSector = 9
+                Case 4097 To 8192 : HueSector = 10
+                Case 0 To 4096 : HueSector = 11
+                Case 61441 To 65536 : HueSector = 12
+                Case 57345 To 61440 : HueSector = 13
+                Case 53249 To 57344 : HueSector = 14
+                Case 49153 To 53248 : HueSector = 15
             End Select
             ' The two lowest bands both give 0 and the two highest both give 4, leaving five
             ' lightness levels.
             Select Case RSum
-                Case 0 To 9362 : Sum = 0
-                Case 9363 To 18724 : Sum = 0
-                Case 18725 To 28086 : Sum = 1
-                Case 28087 To 37449 : Sum = 2
-                Case 37450 To 46811 : Sum = 3
-                Case 46812 To 56173 : Sum = 4
-                Case 56174 To 65536 : Sum = 4
+                Case 0 To 9362 : LightBand = 0
+                Case 9363 To 18724 : LightBand = 0
+                Case 18725 To 28086 : LightBand = 1
+                Case 28087 To 37449 : LightBand = 2
+                Case 37450 To 46811 : LightBand = 3
+                Case 46812 To 56173 : LightBand = 4
+                Case 56174 To 65536 : LightBand = 4
             End Select
             ' Sixteen hue sectors times five lightness steps. For example, pure red (255,0,0) has
-            ' hue 0, so Hue1 = 11. SumS = 32640, so Sum = 2. The code is 11*16 + 2 + 10 = 188.
-            PROPByte = Hue1 * 16 + Sum + 10
+            ' hue 0, so HueSector = 11. SumS = 32640, so LightBand = 2. The code is 11*16 + 2 +
+            ' 10 = 188.
+            PROPByte = HueSector * 16 + LightBand + 10
         End If
         RGBtoPropByte = PROPByte
     End Function
@@ -377,7 +378,7 @@ Partial Public Class Form1
         Dim SizeX As Integer = 127
         Dim SizeY As Integer = 95
         Dim PROPtv(SizeX, SizeY, 3) As Byte
-        Dim BWPalette(20000) As Byte
+        Dim TVCodes(20000) As Byte
         Dim FilePath As String
         Dim filestream As System.IO.FileStream
         FilePath = TextBox23.Text & TextBox22.Text
@@ -407,7 +408,7 @@ Partial Public Class Form1
         Dim k As Integer = 0
         For f = 0 To SizeY
             For i = 0 To SizeX
-                BWPalette(k) = PROPtv(i, f, 3)
+                TVCodes(k) = PROPtv(i, f, 3)
                 k = k + 1
             Next i
         Next f
@@ -415,7 +416,7 @@ Partial Public Class Form1
         FilePath = TextBox23.Text & TextBox21.Text
         stream = New System.IO.FileStream(FilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write)
         ' 12288 bytes, one per pixel for 128x96, in row order.
-        stream.Write(BWPalette, 0, 4096 + 8192)
+        stream.Write(TVCodes, 0, 4096 + 8192)
         stream.Close()
     End Sub
     ''' <summary>
@@ -432,7 +433,7 @@ Partial Public Class Form1
         Dim Z As Integer = 0
         For f = 0 To 15
             ' Places each hue at the centre of a 4096-wide sector in RGBtoPropByte. For example, f
-            ' = 0 gives 11.5/16, the middle of the Hue1 = 0 range 45057 to 49152.
+            ' = 0 gives 11.5/16, the middle of the HueSector = 0 range 45057 to 49152.
             Angle = (15 - f) - 3.5
             If Angle < 0 Then Angle = Angle + 16
             For i = 5 To 1 Step -1
@@ -442,7 +443,7 @@ Partial Public Class Form1
                 Palette(k, 1) = RGB.G
                 Palette(k, 2) = RGB.B
                 ' i runs from 5 down to 1, giving codes f*16+14 down to f*16+10. These match
-                ' Hue1*16 + Sum + 10 in RGBtoPropByte with Sum = i - 1.
+                ' HueSector*16 + LightBand + 10 in RGBtoPropByte with LightBand = i - 1.
                 Palette(k, 3) = f * 16 + 9 + i
                 k = k + 1
             Next i
