@@ -65,9 +65,9 @@ Partial Public Class Form1
             For DX = 0 To (XX)
                 P = Newmap.GetPixel(DX, DD)  ' read the color of the pixel
                 'image1 is an array of real numbers to keep accumulated errors
-                Image1(DX, DD, 0) = CInt(P.R)
-                Image1(DX, DD, 1) = CInt(P.G)
-                Image1(DX, DD, 2) = CInt(P.B)
+                Image1(DX, DD, 0) = P.R
+                Image1(DX, DD, 1) = P.G
+                Image1(DX, DD, 2) = P.B
             Next DX
         Next DD
         Dim nu As New Bitmap(Me.PictureBox100.Image) ' makes a map of the original image to work with
@@ -136,12 +136,12 @@ Partial Public Class Form1
             For DX = 0 To (XX)
                 P = Newmap2.GetPixel(DX, DD)  ' read the color of the pixel
                 'image2 is double vertical and double horizontal to fill a x4 bottom layer
-                Image2(DX * 2, DD, 0) = CInt(P.R)
-                Image2(DX * 2, DD, 1) = CInt(P.G)
-                Image2(DX * 2, DD, 2) = CInt(P.B)
-                Image2(DX * 2 + 1, DD, 0) = CInt(P.R)
-                Image2(DX * 2 + 1, DD, 1) = CInt(P.G)
-                Image2(DX * 2 + 1, DD, 2) = CInt(P.B)
+                Image2(DX * 2, DD, 0) = P.R
+                Image2(DX * 2, DD, 1) = P.G
+                Image2(DX * 2, DD, 2) = P.B
+                Image2(DX * 2 + 1, DD, 0) = P.R
+                Image2(DX * 2 + 1, DD, 1) = P.G
+                Image2(DX * 2 + 1, DD, 2) = P.B
             Next DX
         Next DD
         ' XX must be widened before the dither and the loops below, or only the left half of
@@ -322,9 +322,9 @@ Partial Public Class Form1
                     For DX = 0 To (XX)
                         P = NewBit.GetPixel(DX, DY)  ' read the color of the pixel
                         'image1 is an array of real numbers to keep accumulated errors
-                        Image1(DX, DY, 0) = CInt(P.R)
-                        Image1(DX, DY, 1) = CInt(P.G)
-                        Image1(DX, DY, 2) = CInt(P.B)
+                        Image1(DX, DY, 0) = P.R
+                        Image1(DX, DY, 1) = P.G
+                        Image1(DX, DY, 2) = P.B
                     Next DX
                 Next DY
                 NewBit.Dispose()
@@ -418,9 +418,9 @@ Partial Public Class Form1
             For DX = 0 To (XX - 1)
                 P = NewBit2.GetPixel(DX, DY)  ' read the color of the pixel
                 'image2 is an array of real numbers to keep accumulated errors
-                Image2(DX, DY, 0) = CInt(P.R)
-                Image2(DX, DY, 1) = CInt(P.G)
-                Image2(DX, DY, 2) = CInt(P.B)
+                Image2(DX, DY, 0) = P.R
+                Image2(DX, DY, 1) = P.G
+                Image2(DX, DY, 2) = P.B
             Next DX
         Next DY
         ' 192 / 2 = 96 rows.
@@ -546,9 +546,9 @@ Partial Public Class Form1
             For DX = 0 To (XX)
                 P = Newmap.GetPixel(DX, DY)  ' read the color of the pixel
                 'image1 is an array of real numbers to keep accumulated errors
-                Image1(DX, DY, 0) = CInt(P.R)
-                Image1(DX, DY, 1) = CInt(P.G)
-                Image1(DX, DY, 2) = CInt(P.B)
+                Image1(DX, DY, 0) = P.R
+                Image1(DX, DY, 1) = P.G
+                Image1(DX, DY, 2) = P.B
             Next DX
         Next DY
         ' 15 is the last index of the 16-entry palette.
@@ -588,9 +588,9 @@ Partial Public Class Form1
             For DX = 0 To (XX)
                 P = Newmap.GetPixel(DX, DY)  ' read the color of the pixel
                 'image1 is an array of real numbers to keep accumulated errors
-                Image1(DX, DY, 0) = CInt(P.R)
-                Image1(DX, DY, 1) = CInt(P.G)
-                Image1(DX, DY, 2) = CInt(P.B)
+                Image1(DX, DY, 0) = P.R
+                Image1(DX, DY, 1) = P.G
+                Image1(DX, DY, 2) = P.B
             Next DX
         Next DY
         FloydSteinberg(TVPalette, 85, Image1, XX, YY)

@@ -264,9 +264,6 @@ Partial Public Class Form1
         Dim redDS As Long
         Dim blueDS As Long
         Dim SumS As Long
-        Dim LSum As Long
-        Dim LHue As Long
-        Dim Hue As Long
         Dim Saturation As Long
         Dim RSum As Long
         Dim PROPByte As Byte
@@ -312,7 +309,6 @@ Partial Public Class Form1
         End If
         Saturation = saturationS
         RSum = SumS
-        Hue = hueS
         ' The saturation formula gives 65536 for a fully saturated colour, as with pure red, so it
         ' is capped at 65535.
         If Saturation > 65535 Then Saturation = 65535
@@ -320,8 +316,7 @@ Partial Public Class Form1
         ' Pixels that are dark, light or weakly saturated get one of six grey codes, 2 to 7,
         ' chosen by lightness alone. All other pixels get a colour code from 10 to 254.
         If RSum < 10922 Or RSum > 54613 Or Saturation < 16384 Then
-            LSum = RSum
-            Select Case LSum
+            Select Case RSum
                 Case 0 To 10922 : PROPByte = 2
                 Case 10923 To 21844 : PROPByte = 3
                 Case 21845 To 32766 : PROPByte = 4
@@ -330,8 +325,7 @@ Partial Public Class Form1
                 Case 54611 To 65536 : PROPByte = 7
             End Select
         Else
-            LHue = Hue
-            Select Case LHue
+            Select Case hueS
                 ' Each sector is 4096 wide, one sixteenth of a turn. The index falls as the hue
                 ' rises and wraps from 11 back to 12 at 0, so the ranges must cover all of 0 to
                 ' 65536 with no gaps.

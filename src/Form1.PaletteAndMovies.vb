@@ -121,13 +121,7 @@ Partial Public Class Form1
     ''' down from 23/32 and wrap past 1/32 to 31/32.
     ''' </summary>
     Private Sub Button20_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
-        Dim hue, lum, sat As Double 'Speichert korrespondierende Farbeigenschaften
-        Dim pal_color As System.Drawing.Color
-        hue = 0.2
-        sat = 0
-        lum = 0.5
-
-        pal_color = HSL_to_RGB(hue, sat, lum)
+        Dim lum, sat As Double 'Speichert korrespondierende Farbeigenschaften
         sat = 0.7
         lum = 0.5
         PictureBox11.BackColor = HSL_to_RGB(23 / 32, sat, lum)
@@ -457,15 +451,13 @@ Partial Public Class Form1
         Dim pixel As System.Drawing.Color
         Dim result As Byte
 
-        pixel = System.Drawing.Color.FromArgb(255, CInt(R), CInt(G), CInt(B))
+        pixel = System.Drawing.Color.FromArgb(255, R, G, B)
 
         org_hu = pixel.GetHue
 
         org_sa = pixel.GetSaturation
         org_br = pixel.GetBrightness
 
-        Hu = org_hu
-        Sa = org_sa
         Br = org_br
 
         If org_sa > 0.25 Then
