@@ -131,7 +131,7 @@ Partial Public Class Form1
         ' manipulate bottom layer 
         Dim Newmap2 As New Bitmap(Me.PictureBox100.Image)
         ' 256 x 96 pixels: twice the width of the top layer, same height.
-        Dim Image2(255, 95, 3) As Double
+        Dim Image2(255, YY, 3) As Double
         For DD = 0 To (YY)
             For DX = 0 To (XX)
                 P = Newmap2.GetPixel(DX, DD)  ' read the color of the pixel
